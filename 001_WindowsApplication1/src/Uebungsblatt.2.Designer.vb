@@ -1,0 +1,65 @@
+Partial Class Uebungsblatt
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lb_Aufforderung As System.Windows.Forms.Label
+    Friend WithEvents lb_Geloeste_Aufgaben As System.Windows.Forms.Label
+    Friend WithEvents Noch_im_Rennen As System.Windows.Forms.Label
+    Friend WithEvents pb_Aufforderung As System.Windows.Forms.PictureBox
+    Friend WithEvents pb_Hinweis As System.Windows.Forms.PictureBox
+    Friend WithEvents lb_Prof1 As System.Windows.Forms.Label
+    Friend WithEvents lb_Prof2 As System.Windows.Forms.Label
+    Friend WithEvents lb_Zeitanzeige As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents lb_Kreuz1 As System.Windows.Forms.Label
+    Friend WithEvents lb_Kreuz2 As System.Windows.Forms.Label
+    Friend WithEvents lb_Kreuz3 As System.Windows.Forms.Label
+    Friend WithEvents lb_Kreuz4 As System.Windows.Forms.Label
+    Friend WithEvents pb_Zusatz As System.Windows.Forms.PictureBox
+    Friend WithEvents bn_Auswertung As System.Windows.Forms.Button
+    Friend WithEvents bn_Ende As System.Windows.Forms.Button
+    Friend WithEvents lb_Punkte As System.Windows.Forms.Label
+    Friend WithEvents bn_weiter As System.Windows.Forms.Button
+    Friend WithEvents lb_Kommentar As System.Windows.Forms.Label
+    Friend WithEvents bn_Loesung As System.Windows.Forms.Button
+    Friend WithEvents tb_Kreuz4 As System.Windows.Forms.TextBox
+    Friend WithEvents tb_Kreuz3 As System.Windows.Forms.TextBox
+    Friend WithEvents tb_Kreuz2 As System.Windows.Forms.TextBox
+    Friend WithEvents tb_Kreuz1 As System.Windows.Forms.TextBox
+    Friend WithEvents gb_Ende As System.Windows.Forms.GroupBox
+    Friend WithEvents bn_Schluss As System.Windows.Forms.Button
+    Friend WithEvents rb_nein As System.Windows.Forms.RadioButton
+    Friend WithEvents rb_ja As System.Windows.Forms.RadioButton
+    Friend WithEvents bn_Naechster_Spieler As System.Windows.Forms.Button
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents PD_Vorschau As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents PD_Drucken As System.Drawing.Printing.PrintDocument
+    Friend WithEvents lb_Lueckenwort_1 As System.Windows.Forms.Label
+    Friend WithEvents lb_Lueckenwort_2 As System.Windows.Forms.Label
+    Friend WithEvents lb_Lueckenwort_3 As System.Windows.Forms.Label
+    Friend WithEvents lb_Lueckenwort_6 As System.Windows.Forms.Label
+    Friend WithEvents lb_Lueckenwort_5 As System.Windows.Forms.Label
+    Friend WithEvents lb_Lueckenwort_4 As System.Windows.Forms.Label
+    Friend WithEvents PD_Dialog As System.Windows.Forms.PrintDialog
+    Friend WithEvents tb_Lueckenwort_1 As System.Windows.Forms.TextBox
+    Friend WithEvents lb_Luecke_1 As System.Windows.Forms.Label
+    Friend WithEvents lb_Luecke_2 As System.Windows.Forms.Label
+    Friend WithEvents tb_Lueckenwort_2 As System.Windows.Forms.TextBox
+    Friend WithEvents lb_Luecke_4 As System.Windows.Forms.Label
+    Friend WithEvents tb_Lueckenwort_4 As System.Windows.Forms.TextBox
+    Friend WithEvents lb_Luecke_3 As System.Windows.Forms.Label
+    Friend WithEvents tb_Lueckenwort_3 As System.Windows.Forms.TextBox
+    Friend WithEvents bn_Antwort As System.Windows.Forms.Button
+    Friend WithEvents Timer4 As System.Windows.Forms.Timer
+    Friend WithEvents rt_Text As System.Windows.Forms.RichTextBox
+    Friend WithEvents lb_MC_Frage As System.Windows.Forms.Label
+    Friend WithEvents lb_MC_Antwort_1 As System.Windows.Forms.Label
+    Friend WithEvents lb_MC_Antwort_2 As System.Windows.Forms.Label
+    Friend WithEvents lb_MC_Antwort_3 As System.Windows.Forms.Label
+    Friend WithEvents lb_MC_Antwort_4 As System.Windows.Forms.Label
+    Friend WithEvents gb_Titel_Arbeitsblatt As System.Windows.Forms.GroupBox
+    Friend WithEvents tb_Titel_Arbeitsblatt As System.Windows.Forms.TextBox
+    Friend WithEvents bn_Titel_Arbeitsblatt As System.Windows.Forms.Button
+    Friend WithEvents lb_Prof3 As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+
+End Class
