@@ -230,21 +230,21 @@ Public Class Auswertung
                 ' and 5 share one text and sound, and grade 0 matches no case.
                 Case 1
                     lb_Note.Text = Anweisungen_Auswertung(1)
-                    Pfadname = "\sound\Wertung_1.wav"
+                    Pfadname = "\Sound\Wertung_1.wav"
                     ' Timer1_Tick stops the speaker animation once the stopwatch passes this many
                     ' milliseconds.
                     Soundzeit = 2060
                 Case 2
                     lb_Note.Text = Anweisungen_Auswertung(2)
-                    Pfadname = "\sound\Wertung_2.wav"
+                    Pfadname = "\Sound\Wertung_2.wav"
                     Soundzeit = 2500
                 Case 3
                     lb_Note.Text = Anweisungen_Auswertung(3)
-                    Pfadname = "\sound\Wertung_3.wav"
+                    Pfadname = "\Sound\Wertung_3.wav"
                     Soundzeit = 2200
                 Case 4, 5
                     lb_Note.Text = Anweisungen_Auswertung(4)
-                    Pfadname = "\sound\Wertung_4.wav"
+                    Pfadname = "\Sound\Wertung_4.wav"
                     Soundzeit = 2600
                 Case Else
                 End Select
@@ -289,7 +289,7 @@ Public Class Auswertung
             Anrede = "liebe "
         End If
         If Musik = True Then
-            Pfadname = "\sound\Tusch.wav"
+            Pfadname = "\Sound\Tusch.wav"
             My.Computer.Audio.Play(Pfad + Pfadname, AudioPlayMode.Background)
         End If
         lb_Note.Text = "Gratuliere, " + Anrede + Spielerliste(S_Zaehler, 0) + "," + vbCr + "eine Spitzenleistung!!!"
@@ -588,7 +588,7 @@ Public Class Auswertung
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' The timer ticks every 200 ms and cycles through frames 1 to 8. Each tick loads a new
         ' image from disk.
-        bild = System.Drawing.Image.FromFile(Pfad + "\Bilder\sprechen_" + CStr(CInt(Bildzaehler)) + ".jpg")
+        bild = Bild_laden(Pfad + "\Bilder\sprechen_" + CStr(CInt(Bildzaehler)) + ".jpg")
         pb_Hinweis.Image = bild
         Bildzaehler = Bildzaehler + 1
         If Bildzaehler = 9 Then Bildzaehler = 1

@@ -47,7 +47,7 @@ Partial Public Class Editor
                 Try
                     ' An existing picture file of the same name is never overwritten.
                     If Not System.IO.File.Exists(Speicherpfad & "Bilder\" & Zusatzbilder_Pfad_MC(i)) Then
-                        Zusatzbilder_MC(i).Save(Speicherpfad & "Bilder\" & Zusatzbilder_Pfad_MC(i), System.Drawing.Imaging.ImageFormat.Jpeg)
+                        Bild_speichern(Zusatzbilder_MC(i), Speicherpfad & "Bilder\" & Zusatzbilder_Pfad_MC(i))
                     End If
                 Catch ex As Exception
                     ' On a picture error the save path goes back to the program's catalogue
@@ -66,7 +66,7 @@ Partial Public Class Editor
             If Zusatzbilder_Pfad_LT(i) <> "kein Bild" Then
                 Try
                     If Not System.IO.File.Exists(Speicherpfad & "Bilder\" & Zusatzbilder_Pfad_LT(i)) Then
-                        Zusatzbilder_LT(i).Save(Speicherpfad & "Bilder\" & Zusatzbilder_Pfad_LT(i), System.Drawing.Imaging.ImageFormat.Jpeg)
+                        Bild_speichern(Zusatzbilder_LT(i), Speicherpfad & "Bilder\" & Zusatzbilder_Pfad_LT(i))
 
                     End If
                 Catch ex As Exception

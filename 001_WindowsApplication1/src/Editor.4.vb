@@ -230,12 +230,12 @@ Partial Public Class Editor
                 If Fragenkennung = "LT" Then
                     Fragenzaehler_LT = Fragenummern(Fragenzaehler, 2)
                     Zusatzbilder_Pfad_LT(Fragenzaehler_LT) = Datei
-                    Zusatzbilder_LT(Fragenzaehler_LT) = Bitmap.FromFile(Pfad)
+                    Zusatzbilder_LT(Fragenzaehler_LT) = Bild_laden(Pfad)
                     pb_Zusatz.Image = Zusatzbilder_LT(Fragenzaehler_LT)
                 Else
                     Fragenzaehler_MC = Fragenummern(Fragenzaehler, 2)
                     Zusatzbilder_Pfad_MC(Fragenzaehler_MC) = Datei
-                    Zusatzbilder_MC(Fragenzaehler_MC) = Bitmap.FromFile(Pfad)
+                    Zusatzbilder_MC(Fragenzaehler_MC) = Bild_laden(Pfad)
                     pb_Zusatz.Image = Zusatzbilder_MC(Fragenzaehler_MC)
                 End If
 

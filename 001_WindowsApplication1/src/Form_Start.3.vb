@@ -7,7 +7,7 @@ Partial Public Class Form_Start
 
         ' All picture, sound and password paths are built from the current working directory, so
         ' the program must be started with its own folder as working directory; otherwise
-        ' Image.FromFile throws FileNotFoundException.
+        ' Bild_laden throws FileNotFoundException.
         Pfad = CurDir()
         ' Pfad des Verzeichnisses
 
@@ -20,12 +20,12 @@ Partial Public Class Form_Start
 
         ' Erzeugen der Startbilder
         For x As Int16 = 1 To 5
-            Startbilder(x) = Image.FromFile(Pfad & "\Bilder\Problem_" & x & ".jpg")
+            Startbilder(x) = Bild_laden(Pfad & "\Bilder\Problem_" & x & ".jpg")
         Next
 
         For x As Int16 = 1 To 10
             ' Titel1.jpg to Titel10.jpg must all exist, or loading stops with an exception.
-            Titelbilder(x) = Image.FromFile(Pfad & "\Bilder\Titel" & x & ".jpg")
+            Titelbilder(x) = Bild_laden(Pfad & "\Bilder\Titel" & x & ".jpg")
         Next
 
         Bildzaehler = 1
@@ -57,7 +57,7 @@ Partial Public Class Form_Start
         Sprechbilder_laden()
 
         ' Slot 0 of Startbilder holds the board picture; the load loop fills only slots 1 to 5.
-        Startbilder(0) = Image.FromFile(Pfad & "\Bilder\Tafel.jpg")
+        Startbilder(0) = Bild_laden(Pfad & "\Bilder\Tafel.jpg")
         ' Tafel
 
         AZ_Spieler = 0
@@ -111,7 +111,7 @@ Partial Public Class Form_Start
         Next
 
 
-        SP = "C:\Users\Public\Documents"
+        SP = Environ("PUBLIC") & "\Documents"
         ' Speicherpfad; wichtig  nur Propramm beim Anfangsstart
 
         If Directory.Exists(SP & "\Spiel des Wissens") = False Then
@@ -164,7 +164,7 @@ Partial Public Class Form_Start
         End If
 
         Brettspiel = False ' kein Brettspiel
-        lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+        lb_Wuerfelspiel.Image = Bild_laden(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
 
         rb_Brettspiel_nein.Checked = True ' kein Brettspiel
 

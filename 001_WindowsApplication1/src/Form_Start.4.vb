@@ -154,7 +154,7 @@ Partial Public Class Form_Start
                 Exit Sub
             Case 1
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Bild_laden(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
                 rb_Brettspiel_nein.Checked = True
                 gb_Brettspiel.Enabled = False
                 ' Repeating questions is offered only to a single player in practice mode with a
@@ -199,7 +199,7 @@ Partial Public Class Form_Start
         gb_Spieler.BackgroundImage = Nothing
         If AZ_Spieler = 1 Then
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Bild_laden(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
             rb_Brettspiel_nein.Checked = True
             gb_Brettspiel.Enabled = False
             If Datei_geladen And AZ_Spieler = 1 And Not Modus Then gb_Fragen_wiederholen.Enabled = True
@@ -319,7 +319,7 @@ Partial Public Class Form_Start
     ''' <summary>
     ''' Only players 1 to 3 get figures. Slot i holds the figure image and slot i + 3 the variant
     ''' with a leading underscore. Without Eigene_Wahl the file is named by the text in column 0;
-    ''' otherwise it is named by gender and slot, e.g. m_2. Image.FromFile throws if a file is
+    ''' otherwise it is named by gender and slot, e.g. m_2. Bild_laden throws if a file is
     ''' missing.
     ''' </summary>
     Sub Spielfiguren_laden()
@@ -328,16 +328,16 @@ Partial Public Class Form_Start
             Select Case i
                 Case 1
                     If Not Eigene_Wahl Then Spieler = Spielerliste(1, 0) Else If Spielerliste(1, 1) = "m" Then Spieler = "m_1" Else Spieler = "w_1"
-                    Spielfiguren(1) = Image.FromFile(Pfad & "\Bilder\" & Spieler & ".jpg")
-                    Spielfiguren(4) = Image.FromFile(Pfad & "\Bilder\_" & Spieler & ".jpg")
+                    Spielfiguren(1) = Bild_laden(Pfad & "\Bilder\" & Spieler & ".jpg")
+                    Spielfiguren(4) = Bild_laden(Pfad & "\Bilder\_" & Spieler & ".jpg")
                 Case 2
                     If Not Eigene_Wahl Then Spieler = Spielerliste(2, 0) Else If Spielerliste(2, 1) = "m" Then Spieler = "m_2" Else Spieler = "w_2"
-                    Spielfiguren(2) = Image.FromFile(Pfad & "\Bilder\" & Spieler & ".jpg")
-                    Spielfiguren(5) = Image.FromFile(Pfad & "\Bilder\_" & Spieler & ".jpg")
+                    Spielfiguren(2) = Bild_laden(Pfad & "\Bilder\" & Spieler & ".jpg")
+                    Spielfiguren(5) = Bild_laden(Pfad & "\Bilder\_" & Spieler & ".jpg")
                 Case 3
                     If Not Eigene_Wahl Then Spieler = Spielerliste(3, 0) Else If Spielerliste(3, 1) = "m" Then Spieler = "m_3" Else Spieler = "w_3"
-                    Spielfiguren(3) = Image.FromFile(Pfad & "\Bilder\" & Spieler & ".jpg")
-                    Spielfiguren(6) = Image.FromFile(Pfad & "\Bilder\_" & Spieler & ".jpg")
+                    Spielfiguren(3) = Bild_laden(Pfad & "\Bilder\" & Spieler & ".jpg")
+                    Spielfiguren(6) = Bild_laden(Pfad & "\Bilder\_" & Spieler & ".jpg")
             End Select
         Next
     End Sub
@@ -406,7 +406,7 @@ Partial Public Class Form_Start
                 rb_Brettspiel_nein.Checked = True
                 Brettspiel = False
                 lb_Wuerfelspiel.Image = _
-                Image.FromFile(Pfad & _
+                Bild_laden(Pfad & _
                                "\Bilder\Kein_Wuerfelspiel.jpg")
             Case "Testmodus"
                 UebungenToolStripMenuItem1.Text = "Übungsmodus"
@@ -456,16 +456,16 @@ Partial Public Class Form_Start
     Sub Sound_und_Laenge_definieren()
         ' Column 0 holds the file path relative to Pfad, column 1 the length read by
         ' Soundzeiten_laden. Both use indices 1 to 10.
-        Sound_und_Laenge(1, 0) = "\sound\Richtig1.wav"
-        Sound_und_Laenge(2, 0) = "\sound\Richtig2.wav"
-        Sound_und_Laenge(3, 0) = "\sound\Richtig3.wav"
-        Sound_und_Laenge(4, 0) = "\sound\Richtig4.wav"
-        Sound_und_Laenge(5, 0) = "\sound\Richtig5.wav"
-        Sound_und_Laenge(6, 0) = "\sound\Richtig6.wav"
-        Sound_und_Laenge(7, 0) = "\sound\Richtig7.wav"
-        Sound_und_Laenge(8, 0) = "\sound\Richtig8.wav"
-        Sound_und_Laenge(9, 0) = "\sound\Richtig9.wav"
-        Sound_und_Laenge(10, 0) = "\sound\Richtig10.wav"
+        Sound_und_Laenge(1, 0) = "\Sound\Richtig1.wav"
+        Sound_und_Laenge(2, 0) = "\Sound\Richtig2.wav"
+        Sound_und_Laenge(3, 0) = "\Sound\Richtig3.wav"
+        Sound_und_Laenge(4, 0) = "\Sound\Richtig4.wav"
+        Sound_und_Laenge(5, 0) = "\Sound\Richtig5.wav"
+        Sound_und_Laenge(6, 0) = "\Sound\Richtig6.wav"
+        Sound_und_Laenge(7, 0) = "\Sound\Richtig7.wav"
+        Sound_und_Laenge(8, 0) = "\Sound\Richtig8.wav"
+        Sound_und_Laenge(9, 0) = "\Sound\Richtig9.wav"
+        Sound_und_Laenge(10, 0) = "\Sound\Richtig10.wav"
     End Sub
 
     Sub Soundzeiten_laden()
@@ -501,7 +501,7 @@ Partial Public Class Form_Start
     ''' Titelbilder(5).
     ''' </summary>
     Private Sub Timer_Start_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Start.Tick
-        pb_Start.Image = Startbilder.Item(Bildzaehler)
+        pb_Start.Image = Startbilder(Bildzaehler)
         If Bildzaehler > 2 Then My.Computer.Audio.Play(Pfad & "\Sound\Wischen.wav", AudioPlayMode.Background)
         Bildzaehler = Bildzaehler + 1
         If Bildzaehler = 6 Then
@@ -515,7 +515,7 @@ Partial Public Class Form_Start
         ' The designer interval applies only to the first tick; every later title image follows
         ' after 20 ms.
         Timer_Startbild.Interval = 20
-        pb_Start.Image = Titelbilder.Item(Bildzaehler)
+        pb_Start.Image = Titelbilder(Bildzaehler)
         Bildzaehler = Bildzaehler + 1
         ' Titelbilder 5 to 10 have been shown. The start screen is set up only after the animation
         ' ends.
@@ -575,11 +575,11 @@ Partial Public Class Form_Start
             ' The chosen folder must sit two levels below a base folder. D:\Quiz\Biologie\Katalog1
             ' gives Katalogname Katalog1, Fachgebiet Biologie and Pfad_zum_Speichern D:\Quiz.
             ' D:\Katalog1 has no separator above the catalogue's parent and is rejected.
-            n = Ordner.LastIndexOf("\")
+            n = Ordner.LastIndexOfAny("\/".ToCharArray)
             If Not n = -1 Then
                 Ordner = Katalogpfad.Substring(0, n)
                 Katalogname = Katalogpfad.Substring(n + 1)
-                n = Ordner.LastIndexOf("\")
+                n = Ordner.LastIndexOfAny("\/".ToCharArray)
                 If Not n = -1 Then
                     Fachgebiet = Ordner.Substring(n + 1)
                     Pfad_zum_Speichern = Ordner.Substring(0, n)

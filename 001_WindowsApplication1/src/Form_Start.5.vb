@@ -104,11 +104,10 @@ Partial Public Class Form_Start
                     Bewertung_LT(Lueckentext) = 2 * Muster_LT
                     Gesamtpunktzahl += Bewertung_LT(Lueckentext)
                     ' "kein Bild" is the literal marker for a question without an image.
-                    ' Bitmap.FromFile keeps the image file open until the bitmap is disposed.
                     If Zusatzbilder_Pfad_LT(Lueckentext) <> "kein Bild" Then
                         Try
                             Bildname = Zusatzbilder_Pfad_LT(Lueckentext)
-                            Zusatzbilder_LT(Lueckentext) = System.Drawing.Bitmap.FromFile(Ladeverzeichnis & Bildname)
+                            Zusatzbilder_LT(Lueckentext) = Bild_laden(Ladeverzeichnis & Bildname)
                         Catch ex As Exception
                             ProgressBar1.Visible = False
                             Pfad_zum_Speichern = Sicherung_Pfad
@@ -139,7 +138,7 @@ Partial Public Class Form_Start
                     If Zusatzbilder_Pfad_MC(MC_Text) <> "kein Bild" Then
                         Try
                             Bildname = Zusatzbilder_Pfad_MC(MC_Text)
-                            Zusatzbilder_MC(MC_Text) = System.Drawing.Bitmap.FromFile(Ladeverzeichnis & Bildname)
+                            Zusatzbilder_MC(MC_Text) = Bild_laden(Ladeverzeichnis & Bildname)
                         Catch ex As Exception
                             ProgressBar1.Visible = False
                             Pfad_zum_Speichern = Sicherung_Pfad
@@ -311,7 +310,7 @@ Partial Public Class Form_Start
     Private Sub LB_Vorhandene_Dateien_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LB_Vorhandene_Dateien.SelectedIndexChanged
         ' In this single-line If, both statements after Then belong to the subject stage and both
         ' after Else belong to the catalogue stage.
-        If Ordner_gewaehlt = False Then Fachgebiet = LB_Vorhandene_Dateien.SelectedItem : bn_Ordner.Enabled = True Else : Katalogname = LB_Vorhandene_Dateien.SelectedItem : bn_FK_Wahl.Enabled = True
+        If Ordner_gewaehlt = False Then Fachgebiet = LB_Vorhandene_Dateien.SelectedItem : bn_Ordner.Enabled = True Else Katalogname = LB_Vorhandene_Dateien.SelectedItem : bn_FK_Wahl.Enabled = True
         bn_FK_Abbruch.Enabled = True
     End Sub
 
@@ -348,7 +347,7 @@ Partial Public Class Form_Start
         If Not AufgabenDruckenToolStripMenuItem.Checked Then
             AufgabenDruckenToolStripMenuItem.Checked = True : Ausgabe_Drucker = True
             lb_Datei.Visible = True : Zeitgrenze = False : Brettspiel = False
-            lb_Wuerfelspiel.Image = System.Drawing.Bitmap.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Bild_laden(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
             rb_Brettspiel_nein.Checked = True : gb_Brettspiel.Enabled = False
             Musik = False : lb_Musik.Text = "Sprache: nein" : rb_Sprache_nein.Checked = True : gb_Sprache.Enabled = False
             Fragen_wiederholen = False : rb_Fragen_wiederholen_nein.Checked = True : gb_Fragen_wiederholen.Enabled = False
@@ -516,7 +515,7 @@ Partial Public Class Form_Start
         ' Expects sprechen_1.jpg to sprechen_8.jpg under Pfad\Bilder. A missing file throws out of
         ' this method.
         For i = 1 To 8 Step 1
-            Sprechbilder(i) = System.Drawing.Bitmap.FromFile(Pfad & "\Bilder\sprechen_" & i & ".jpg")
+            Sprechbilder(i) = Bild_laden(Pfad & "\Bilder\sprechen_" & i & ".jpg")
         Next
     End Sub
 

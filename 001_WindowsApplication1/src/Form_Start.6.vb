@@ -159,7 +159,7 @@ Partial Public Class Form_Start
             ' and question repetition. All of these are reset together here.
             If rb_Brettspiel_ja.Checked Then
                 Brettspiel = True
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad + "\Bilder\Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Bild_laden(Pfad + "\Bilder\Wuerfelspiel.jpg")
                 UebungenToolStripMenuItem1.Text = "Übungsmodus"
                 UebungenToolStripMenuItem1.Enabled = False
                 Modus = False
@@ -176,7 +176,7 @@ Partial Public Class Form_Start
                 UebungenToolStripMenuItem1.Enabled = True
                 AufgabenDruckenToolStripMenuItem.Enabled = True
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad + "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Bild_laden(Pfad + "\Bilder\Kein_Wuerfelspiel.jpg")
 
                 If Datei_geladen = True And AZ_Spieler = 1 And Modus = False Then
                     gb_Fragen_wiederholen.Enabled = True
@@ -189,7 +189,7 @@ Partial Public Class Form_Start
             gb_Brettspiel.Enabled = False
             rb_Brettspiel_nein.Checked = True
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad + "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Bild_laden(Pfad + "\Bilder\Kein_Wuerfelspiel.jpg")
             If Datei_geladen = True And AZ_Spieler = 1 And Modus = False Then
                 gb_Fragen_wiederholen.Enabled = True
             End If
@@ -321,6 +321,7 @@ Partial Public Class Form_Start
     End Sub
 
     Private Sub GrundeinstellungenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GrundeinstellungenToolStripMenuItem.Click
+        Grundeinstellungen()
     End Sub
     ''' <summary>
     ''' Opening the settings disables the menus and the summary labels until OK or cancel re-enables
@@ -453,13 +454,13 @@ Partial Public Class Form_Start
             End If
             rb_Brettspiel_nein.Checked = True
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad + "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Bild_laden(Pfad + "\Bilder\Kein_Wuerfelspiel.jpg")
         Else
             If AZ_Spieler > 1 Then
                 gb_Brettspiel.Enabled = True
                 rb_Brettspiel_ja.Checked = True
                 Brettspiel = True
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad + "\Bilder\Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Bild_laden(Pfad + "\Bilder\Wuerfelspiel.jpg")
                 UebungenToolStripMenuItem1.Text = "Übungsmodus"
                 Zeitgrenze = False
                 UebungenToolStripMenuItem1.Enabled = False
@@ -473,7 +474,7 @@ Partial Public Class Form_Start
                 gb_Brettspiel.Enabled = False
                 rb_Brettspiel_nein.Checked = True
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad + "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Bild_laden(Pfad + "\Bilder\Kein_Wuerfelspiel.jpg")
                 MessageBox.Show("Das Würfelspiel ist nur möglich, wenn mindestens 2 Spieler angemeldet sind")
             End If
         End If

@@ -42,116 +42,116 @@ Public Class Lernspielhilfe
         Select Case Hilfekennung
             Case 0 'Unterprogramm für die Hilfeauswahl ohne Anfangswert 11
                 cb_Inhalt.Text = "Start_Lernspiel"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Start_Lernspiel.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Start_Lernspiel.jpg")
 
             Case 10 'Unterprogramm für die Hilfeauswahl ohne Anfangswert 11
                 cb_Inhalt.Text = "Start_Lernspiel"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Start_Lernspiel.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Start_Lernspiel.jpg")
 
             Case 11 'Unterprogramm für die Hilfeauswahl mit Anfangswert 11
                 cb_Inhalt.Text = "Lernspiel_starten"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Lernspiel_starten.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Lernspiel_starten.jpg")
                 'Menüpunkt Datei
             Case 12
                 cb_Inhalt.Text = "Fragenkatalog öffnen"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Fragenkatalog öffnen.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Fragenkatalog öffnen.jpg")
             Case 13
                 ' The same menu entry shows the edit page once a question catalogue is loaded, and
                 ' the create page otherwise.
                 If Form_Start.Datei_geladen = True Then
                     cb_Inhalt.Text = "Fragenkatalog bearbeiten"
-                    pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Fragenkatalog bearbeiten.jpg")
+                    pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Fragenkatalog bearbeiten.jpg")
                 Else
                     cb_Inhalt.Text = "Fragenkatalog erstellen"
-                    pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Fragenkatalog erstellen.jpg")
+                    pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Fragenkatalog erstellen.jpg")
                 End If
             Case 20
                 cb_Inhalt.Text = "Übungsmodus"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Übungsmodus.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Übungsmodus.jpg")
             Case 31
                 cb_Inhalt.Text = "Auswahl der Mitspieler"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Auswahl der Mitspieler.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Auswahl der Mitspieler.jpg")
             Case 32
                 cb_Inhalt.Text = "Arbeitsblatt drucken_Einstellungen"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Arbeitsblatt drucken_Einstellungen.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Arbeitsblatt drucken_Einstellungen.jpg")
             Case 33
                 cb_Inhalt.Text = "Level einstellen"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Level einstellen.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Level einstellen.jpg")
             Case 34
                 cb_Inhalt.Text = "Grundeinstellungen_1"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Grundeinstellungen_1.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Grundeinstellungen_1.jpg")
             Case 40
                 cb_Inhalt.Text = "Info"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Info.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Info.jpg")
             Case 41
                 cb_Inhalt.Text = "Über das Lernspiel"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Über das Lernspiel.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Über das Lernspiel.jpg")
             Case 42
                 cb_Inhalt.Text = "Weitere Produkte"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Weitere Produkte.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Weitere Produkte.jpg")
 
             Case 50
                 cb_Inhalt.Text = "Übung-Lückentext"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Übung-Lückentext.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Übung-Lückentext.jpg")
             Case 51
                 cb_Inhalt.Text = "Arbeitsblatt drucken_Übungen"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Arbeitsblatt drucken_Übungen.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Arbeitsblatt drucken_Übungen.jpg")
             Case 52
                 cb_Inhalt.Text = "Übung-Multiple-Choice"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Übung-Multiple-Choice.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Übung-Multiple-Choice.jpg")
             Case 53
                 cb_Inhalt.Text = "Übung-beendet"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Übung-beendet.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Übung-beendet.jpg")
             Case 54
                 cb_Inhalt.Text = "Arbeitsblatt drucken_Titel"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Arbeitsblatt drucken_Titel.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Arbeitsblatt drucken_Titel.jpg")
             Case 55
                 cb_Inhalt.Text = "Arbeitsblatt drucken"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Arbeitsblatt drucken.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Arbeitsblatt drucken.jpg")
             Case 61
                 cb_Inhalt.Text = "Auswertung-Übung"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Auswertung-Übung.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Auswertung-Übung.jpg")
             Case 62
                 cb_Inhalt.Text = "Auswertung-Test"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Auswertung-Test.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Auswertung-Test.jpg")
                 'Menüpunkt Editor
             Case 72
                 cb_Inhalt.Text = "Editor-Datei"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Editor-Datei.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Editor-Datei.jpg")
             Case 810
                 cb_Inhalt.Text = "Editor-bearbeiten"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Editor-bearbeiten.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Editor-bearbeiten.jpg")
             Case 811
                 cb_Inhalt.Text = "Editor-Frage erstellen"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Editor-Frage erstellen.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Editor-Frage erstellen.jpg")
             Case 812
                 cb_Inhalt.Text = "Editor-Multiple Choice erstellen"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Editor-Multiple Choice erstellen.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Editor-Multiple Choice erstellen.jpg")
             Case 813
                 cb_Inhalt.Text = "Editor-Lückentext erstellen"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Editor-Lückentext erstellen.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Editor-Lückentext erstellen.jpg")
             Case 814
                 cb_Inhalt.Text = "Editor-Multiple Choice bearbeiten"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Editor-Multiple Choice bearbeiten.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Editor-Multiple Choice bearbeiten.jpg")
             Case 815
                 cb_Inhalt.Text = "Editor-Lückentext bearbeiten"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Editor-Lückentext bearbeiten.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Editor-Lückentext bearbeiten.jpg")
             Case 816
                 cb_Inhalt.Text = "Editor-Frage erstellen_1"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Editor-Frage erstellen_1.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Editor-Frage erstellen_1.jpg")
 
             Case 82
                 cb_Inhalt.Text = "Editor-Zugriffskennwort ändern"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Editor-Zugriffskennwort ändern.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Editor-Zugriffskennwort ändern.jpg")
             Case 83
                 cb_Inhalt.Text = "Editor-Umblättern"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Editor-Umblättern.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Editor-Umblättern.jpg")
             Case 84
                 cb_Inhalt.Text = "Editor-Grafik bearbeiten"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Editor-Grafik bearbeiten.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Editor-Grafik bearbeiten.jpg")
             Case 9
                 cb_Inhalt.Text = "Würfelspiel"
-                pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\Würfelspiel.jpg")
+                pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\Würfelspiel.jpg")
 
         End Select
         ' Sets the index to the page shown, so forward and back step on from here. This needs
@@ -168,8 +168,8 @@ Public Class Lernspielhilfe
         cb_Inhalt.Text = Inhalt(Hilfenummer)
         cb_Inhalt.SelectAll()
         ' The file name is the topic text plus ".jpg", so every list entry needs a file of exactly
-        ' that name under Pfad\Hilfe. FromFile throws if the file is missing.
-        pb_Hilfe.Image = System.Drawing.Image.FromFile(Pfad & "\Hilfe\" & Inhalt(Hilfenummer) & ".jpg")
+        ' that name under Pfad\Hilfe. Bild_laden throws if the file is missing.
+        pb_Hilfe.Image = Bild_laden(Pfad & "\Hilfe\" & Inhalt(Hilfenummer) & ".jpg")
 
     End Sub
 

@@ -176,7 +176,7 @@ Partial Public Class Uebungsblatt
                 Aufgaben_Stellen()
             End If
         Else  'Frage beendet. Spiel wiederholen?
-            If Brettspiel = True Then Brettspiel_starten() Else : Spiel_vorbei()
+            If Brettspiel = True Then Brettspiel_starten() Else Spiel_vorbei()
         End If
     End Sub
 
@@ -184,7 +184,7 @@ Partial Public Class Uebungsblatt
 
     Private Sub bn_Loesung_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Loesung.Click
         Sprechen_abbrechen()
-        If Fragenart = "MC" Then Loesung_pruefen() Else : Loesung_pruefen_LT()
+        If Fragenart = "MC" Then Loesung_pruefen() Else Loesung_pruefen_LT()
     End Sub
 
     Public Sub Loesung_pruefen()

@@ -263,6 +263,7 @@ Partial Public Class Uebungsblatt
         If Ausgabe_Drucker = True Then
             Fragenzaehler = Fragenzaehler + 1
             If Fragenzaehler > Fragenende Then
+                Druckfragenzaehler = Druckfragenzaehler - 1
                 Knoepfe_aktivieren()
             Else
                 Aufgaben_Stellen()
@@ -501,16 +502,16 @@ Partial Public Class Uebungsblatt
     End Sub
 #Region "HINWEISE"
     Public Sub Auffordern_Zahl()
-        Pfadname = "\sound\Zahl.wav"
+        Pfadname = "\Sound\Zahl.wav"
         Soundzeit = 2050
-        pb_Hinweis.BackgroundImage = Image.FromFile(Pfad + "\Bilder\Hinweis.jpg")
+        pb_Hinweis.BackgroundImage = Bild_laden(Pfad + "\Bilder\Hinweis.jpg")
         pb_Hinweis.Visible = True
         Sprechen()
     End Sub
     Public Sub Auffordern_Auswertung()
-        Pfadname = "\sound\Uebung_14.wav"
+        Pfadname = "\Sound\Uebung_14.wav"
         Soundzeit = 1930
-        pb_Hinweis.BackgroundImage = Image.FromFile(Pfad + "\Bilder\Hinweis.jpg")
+        pb_Hinweis.BackgroundImage = Bild_laden(Pfad + "\Bilder\Hinweis.jpg")
         pb_Hinweis.Visible = True
         Sprechen()
     End Sub
@@ -519,19 +520,19 @@ Partial Public Class Uebungsblatt
         ' + 1.
         Pfadname = Sound_und_Laenge(CStr(Nr + 1), 0)
         Soundzeit = Sound_und_Laenge(CStr(Nr + 1), 1)
-        pb_Hinweis.BackgroundImage = Image.FromFile(Pfad + "\Bilder\Richtig.jpg")
+        pb_Hinweis.BackgroundImage = Bild_laden(Pfad + "\Bilder\Richtig.jpg")
         Sprechen()
     End Sub
     Public Sub falsch()
-        Pfadname = "\sound\Uebung_8.wav"
+        Pfadname = "\Sound\Uebung_8.wav"
         Soundzeit = 2600 'Ab 5.16.5.8!
-        pb_Hinweis.BackgroundImage = Image.FromFile(Pfad + "\Bilder\Falsch.jpg")
+        pb_Hinweis.BackgroundImage = Bild_laden(Pfad + "\Bilder\Falsch.jpg")
         Sprechen()
     End Sub
     Public Sub Hinweis()
-        Pfadname = "\sound\Uebung_13.wav"
+        Pfadname = "\Sound\Uebung_13.wav"
         Soundzeit = 1850
-        pb_Hinweis.BackgroundImage = Image.FromFile(Pfad + "\Bilder\Hinweis.jpg")
+        pb_Hinweis.BackgroundImage = Bild_laden(Pfad + "\Bilder\Hinweis.jpg")
         Sprechen()
     End Sub
 #End Region
@@ -549,7 +550,7 @@ Partial Public Class Uebungsblatt
             pb_Hinweis.Image = Nothing
             StopUhr.Reset()
             ' Playing the silent file replaces a hint that is still playing in the background.
-            My.Computer.Audio.Play(Pfad & "\sound\Leer.wav", AudioPlayMode.Background)
+            My.Computer.Audio.Play(Pfad & "\Sound\Leer.wav", AudioPlayMode.Background)
         End If
     End Sub
 

@@ -672,7 +672,7 @@ Zusatzbild_ausdrucken_beendet_LT:
             lb_Lueckenwort_4.BackColor = Color.WhiteSmoke
             lb_Lueckenwort_5.BackColor = Color.WhiteSmoke
             lb_Lueckenwort_6.BackColor = Color.WhiteSmoke
-            pb_Deckfeld.Image = Image.FromFile(Pfad & "\Bilder\Tabelle_hell.jpg")
+            pb_Deckfeld.Image = Bild_laden(Pfad & "\Bilder\Tabelle_hell.jpg")
         Else
             lb_Lueckenwort_1.BackColor = Color.Transparent
             lb_Lueckenwort_2.BackColor = Color.Transparent
@@ -680,7 +680,7 @@ Zusatzbild_ausdrucken_beendet_LT:
             lb_Lueckenwort_4.BackColor = Color.Transparent
             lb_Lueckenwort_5.BackColor = Color.Transparent
             lb_Lueckenwort_6.BackColor = Color.Transparent
-            pb_Deckfeld.Image = Image.FromFile(Pfad & "\Bilder\Tabelle_dunkel.jpg")
+            pb_Deckfeld.Image = Bild_laden(Pfad & "\Bilder\Tabelle_dunkel.jpg")
         End If
     End Sub
 

@@ -8,9 +8,8 @@ Partial Public Class Uebungsblatt
     ''' </summary>
     Sub Farben_aendern()
         ' The speech bubble image is always the light one, whichever scheme is active.
-        ' Image.FromFile throws if the file under Pfad\Bilder is missing, and it keeps the file
-        ' locked while the image is in use.
-        pb_Aufforderung.Image = System.Drawing.Image.FromFile(Pfad & "\Bilder\K_Blase_hell.jpg")
+        ' Bild_laden throws if the file under Pfad\Bilder is missing.
+        pb_Aufforderung.Image = Bild_laden(Pfad & "\Bilder\K_Blase_hell.jpg")
         ' Stays white on black in both schemes so it matches the light bubble image.
         lb_Aufforderung.BackColor = Color.White
         lb_Aufforderung.ForeColor = Color.Black
@@ -78,7 +77,7 @@ Partial Public Class Uebungsblatt
 
             ' The cover image must be swapped together with the colours, or the table will not
             ' match the scheme.
-            pb_Deckfeld.Image = System.Drawing.Image.FromFile(Pfad & "\Bilder\Tabelle_hell.jpg")
+            pb_Deckfeld.Image = Bild_laden(Pfad & "\Bilder\Tabelle_hell.jpg")
         Else
 
             lb_Kreuz1.BackColor = Color.Transparent
@@ -145,7 +144,7 @@ Partial Public Class Uebungsblatt
             rt_Text.BackColor = lb_Prof1.BackColor
             rt_Text.ForeColor = Color.White
 
-            pb_Deckfeld.Image = System.Drawing.Image.FromFile(Pfad & "\Bilder\Tabelle_dunkel.jpg")
+            pb_Deckfeld.Image = Bild_laden(Pfad & "\Bilder\Tabelle_dunkel.jpg")
         End If
     End Sub
     ' Titel festlegen

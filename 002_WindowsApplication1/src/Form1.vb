@@ -3,7 +3,7 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.StartPosition = FormStartPosition.Manual
-        Pfad = "C:\Users\public\documents"
+        Pfad = Environ("PUBLIC") & "\Documents"
         ' The licence is removed before the question, whatever the user answers.
         If System.IO.File.Exists(Pfad & "\license.wss") Then
             System.IO.File.Delete(Pfad & "\license.wss")

@@ -1,0 +1,197 @@
+' Editor: Zugang, neuer Fragenkatalog, geladener Fragenkatalog, Kennwort
+Public Class EditorTests
+
+    Shared Function Ed() As WindowsApplication1.Editor
+        Return Formulare.Editor
+    End Function
+
+    Shared Sub Editor_oeffnen()
+        Start.FragenkatalogErstellenToolStripMenuItem.PerformClick()
+        Start.tb_Passwort.Text = "4711"
+        Klick(Start.bn_Passwort)
+    End Sub
+
+    Shared Sub Speichern_unter(ByVal Fachgebiet As String, ByVal Katalog As String)
+        Ed.FragenkatalogSpeichernUnterToolStripMenuItem.PerformClick()
+        Ed.tb_speichern.Text = Fachgebiet
+        Klick(Ed.bn_sichern)
+        Ed.tb_speichern.Text = Katalog
+        Klick(Ed.bn_sichern_1)
+    End Sub
+
+    <Fact>
+    Sub Editor_nur_mit_Zugriffskennwort()
+        Spiel_starten()
+        Spieler_waehlen(Start.pb_m_2)
+        Klick(Start.bn_Grundeinstellungen_OK)
+        Start.FragenkatalogErstellenToolStripMenuItem.PerformClick()
+        Assert.True(Start.gb_Passwort.Visible)
+        Start.tb_Passwort.Text = "4712"
+        Klick(Start.bn_Passwort)
+        Assert.Equal("!FALSCH! Bitte erneut eingeben!", Start.gb_Passwort.Text)
+        Assert.Equal("", Start.tb_Passwort.Text)
+        Assert.True(Start.Visible)
+        Start.tb_Passwort.Text = "4711"
+        Klick(Start.bn_Passwort)
+        Assert.True(Ed.Visible)
+        Assert.False(Start.Visible)
+        Assert.Equal("Editor: kein Fragenkatalog", Ed.Text)
+    End Sub
+
+    <Fact>
+    Sub Neuer_Fragenkatalog_wird_gespeichert_und_im_Spiel_geladen()
+        Spiel_starten()
+        Spieler_waehlen(Start.pb_m_2)
+        Klick(Start.bn_Grundeinstellungen_OK)
+        Editor_oeffnen()
+        ' Multiple Choice
+        Klick(Ed.bn_MC_Text)
+        Klick(Ed.bn_abschliessen)
+        Assert.StartsWith("Es wurden nicht alle Textfelder ausgefüllt!", Ed.lb_Aufforderung.Text)
+        Ed.tb_Frage_MC.Text = "Wann fiel die Mauer?"
+        Ed.tb_MC_Antwort_1.Text = "1989"
+        Ed.tb_MC_Antwort_2.Text = "1990"
+        Ed.tb_MC_Antwort_3.Text = "1961"
+        Ed.tb_MC_Antwort_4.Text = "yyy"
+        Klick(Ed.bn_abschliessen)
+        Assert.StartsWith("Es wurde(n) keine richtige(n) Antwort(en) markiert!", Ed.lb_Aufforderung.Text)
+        Ed.tb_Kreuz1.Text = "x"
+        Klick(Ed.bn_abschliessen)
+        Assert.StartsWith("Die Zeichenfolge 'yyy' darf nicht im Text vorkommen.", Ed.lb_Aufforderung.Text)
+        Ed.tb_MC_Antwort_4.Text = "1945"
+        Klick(Ed.bn_abschliessen)
+        Assert.Equal("Für die 2. Frage bitte auf 'Lückentext' oder 'Multiple Choice' klicken.", Ed.lb_Aufforderung.Text)
+        ' Lückentext mit zwei Lücken, einem Zusatzwort und beibehaltenem Anfangsbuchstaben
+        Klick(Ed.bn_LT_Text)
+        Ed.rt_Text.Text = "Die Mauer fiel 1989 in Berlin."
+        Ed.rt_Text.Select(15, 4)
+        Klick(Ed.bn_Luecke)
+        Ed.rt_Text.Select(23, 6)
+        Klick(Ed.bn_Luecke)
+        Assert.Equal("Die Mauer fiel ____ in ______.", Ed.rt_Text.Text)
+        Klick(Ed.bn_abschliessen)
+        Ed.tb_Lueckenwort_3.Text = "Bonn"
+        Klick(Ed.bn_Unsinn)
+        Assert.True(Ed.gb_Anfangsbuchstabe.Visible)
+        Ed.cb_Luecke_2.Checked = True
+        Klick(Ed.bn_Anfangsbuchstabe)
+        Assert.Equal("Die Mauer fiel ____ in B_____.", Ed.rt_Text.Text)
+        ' speichern unter neuem Fachgebiet und Fragenkatalog
+        Ed.FragenkatalogSpeichernUnterToolStripMenuItem.PerformClick()
+        Ed.tb_speichern.Text = "Ge:schichte"
+        Klick(Ed.bn_sichern)
+        Assert.StartsWith("Der Name enthält ungültige Zeichen", Ed.lb_speichern.Text)
+        Ed.tb_speichern.Text = "Geschichte"
+        Klick(Ed.bn_sichern)
+        Ed.tb_speichern.Text = "Mauerfall"
+        Klick(Ed.bn_sichern_1)
+        Assert.Equal("Datei gespeichert", Ed.lb_Meldung.Text)
+        Assert.Equal("Editor, Fragenkatalog: Mauerfall aus dem Fachgebiet Geschichte.", Ed.Text)
+        Klick(Ed.bn_kopiert)
+        Ed.BeendenToolStripMenuItem1.PerformClick()
+        Assert.True(Start.Visible)
+        ' das Spiel liest, was der Editor geschrieben hat
+        Start.FragenkatalogÖffnenToolStripMenuItem.PerformClick()
+        Start.LB_Vorhandene_Dateien.SelectedItem = "Geschichte"
+        Klick(Start.bn_Ordner)
+        Start.LB_Vorhandene_Dateien.SelectedItem = "Mauerfall"
+        Klick(Start.bn_FK_Wahl)
+        Assert.True(Start.Datei_geladen)
+        Assert.Equal(2, CInt(Start.Nummer_letzte_Frage))
+        Assert.Equal("Wann fiel die Mauer?", Start.Frage_Antwort_MC(1, 0))
+        Assert.Equal("X   ", Start.Loesungsmuster(1))
+        Assert.Equal(2, CInt(Start.Bewertung_MC(1)))
+        Assert.Equal("Die Mauer fiel ____ in B_____.", Start.Frage_Antwort_LT(1, 0))
+        Assert.Equal({"1989", "Berlin", "Bonn", "   "}, {Start.Frage_Antwort_LT(1, 1), Start.Frage_Antwort_LT(1, 2), Start.Frage_Antwort_LT(1, 3), Start.Frage_Antwort_LT(1, 4)})
+        Assert.Equal("2", Start.Frage_Antwort_LT(1, 7))
+        Assert.Equal("1"c, Start.Anfangsbuchstabe(1, 2))
+    End Sub
+
+    <Fact>
+    Sub Geladenen_Fragenkatalog_bearbeiten()
+        Spiel_mit_Katalog()
+        Editor_oeffnen()
+        Assert.Equal("Editor, Fragenkatalog: Deutschland aus dem Fachgebiet Erdkunde.", Ed.Text)
+        Assert.Equal("Welche Städte liegen in Deutschland?", Ed.tb_Frage_MC.Text)
+        Assert.Equal("X X ", Ed.tb_Kreuz1.Text & Ed.tb_Kreuz2.Text & Ed.tb_Kreuz3.Text & Ed.tb_Kreuz4.Text)
+        Klick(Ed.bn_vorwaerts)
+        Assert.Equal("Die Hauptstadt von Deutschland ist B_____ .", Ed.rt_Text.Text)
+        Klick(Ed.bn_vorwaerts)
+        Assert.NotNull(Ed.pb_Zusatz.Image)
+        ' Grafik entfernen und wieder hinzufügen
+        Ed.GrafikEntfernenToolStripMenuItem.PerformClick()
+        Assert.Null(Ed.pb_Zusatz.Image)
+        Klick(Ed.bn_kopiert)
+        Dialog_beantworten(Sub(f) Dialogwahl(f, Path.GetFullPath("Fragenkataloge/Erdkunde/Deutschland/Bilder/Karte.jpg")))
+        Ed.GrafikHinzufügenToolStripMenuItem.PerformClick()
+        Assert.NotNull(Ed.pb_Zusatz.Image)
+        Klick(Ed.bn_kopiert)
+        ' Frage löschen und rückgängig
+        Klick(Ed.bn_zurueck)
+        Ed.Frage_LoeschenToolStripMenuItem.PerformClick()
+        Assert.StartsWith("Ordne jedem Fluss", Ed.tb_Frage_MC.Text)
+        Klick(Ed.bn_kopiert)
+        Ed.RueckgaengigToolStripMenuItem.PerformClick()
+        Assert.Equal("Die Hauptstadt von Deutschland ist B_____ .", Ed.rt_Text.Text)
+        ' kopieren und einfügen, ausschneiden
+        Ed.FrageKopierenToolStripMenuItem.PerformClick()
+        Klick(Ed.bn_kopiert)
+        Klick(Ed.bn_vorwaerts)
+        Ed.AusDerZwischenablageToolStripMenuItem.PerformClick()
+        Assert.Equal("Die Hauptstadt von Deutschland ist B_____ .", Ed.rt_Text.Text)
+        Klick(Ed.bn_kopiert)
+        Ed.FrageAusschneidenToolStripMenuItem.PerformClick()
+        Assert.StartsWith("Ordne jedem Fluss", Ed.tb_Frage_MC.Text)
+        Klick(Ed.bn_kopiert)
+        ' Multiple Choice einfügen
+        Ed.MultipleChoiceToolStripMenuItem.PerformClick()
+        Ed.tb_Frage_MC.Text = "Wie heißt der längste Fluss?"
+        Ed.tb_MC_Antwort_1.Text = "Rhein"
+        Ed.tb_MC_Antwort_2.Text = "Elbe"
+        Ed.tb_MC_Antwort_3.Text = "Main"
+        Ed.tb_MC_Antwort_4.Text = "Weser"
+        Ed.tb_Kreuz1.Text = "X"
+        Klick(Ed.bn_abschliessen)
+        Assert.Equal("Eine Frage wurde als 3. Frage eingefügt.", Ed.lb_Aufforderung.Text)
+        ' speichern: die Bilder landen im Ordner Bilder des Katalogs
+        Speichern_unter("Erdkunde", "Deutschland 2")
+        Dim Ordner As String = Start.Pfad_zum_Speichern.Replace("\", "/") & "/Erdkunde/Deutschland 2/"
+        Assert.Equal("07MC01LT01MC02MC03LT02LT03MC04", File.ReadAllText(Ordner & "Fragen.inf"))
+        Assert.Contains("02Wie heißt der längste Fluss?" & vbCrLf & "yyyX   ", File.ReadAllText(Ordner & "MC_Texte.txt"))
+        Assert.Equal(New Drawing.Size(120, 90), New Drawing.Bitmap(Ordner & "Bilder/Karte.jpg").Size)
+        Klick(Ed.bn_kopiert)
+        ' Fragenkatalog entfernen und rückgängig
+        Ed.FragenkatalogEntfernenToolStripMenuItem.PerformClick()
+        Assert.Equal("1. Frage, Lückentext oder Multiple Choice? Bitte auswählen!", Ed.lb_Aufforderung.Text)
+        Assert.True(Ed.bn_MC_Text.Visible)
+        Ed.RueckgaengigToolStripMenuItem.PerformClick()
+        Assert.Equal("Welche Städte liegen in Deutschland?", Ed.tb_Frage_MC.Text)
+        ' zurück zum Start fragt nach dem Speichern
+        Ed.BeendenToolStripMenuItem1.PerformClick()
+        Assert.True(Ed.gb_speichern.Visible)
+        Klick(Ed.bn_Speichern_Nein)
+        Assert.True(Start.Visible)
+        Assert.False(Start.Datei_geladen)
+    End Sub
+
+    <Fact>
+    Sub Zugriffskennwort_aendern()
+        Spiel_mit_Katalog()
+        Editor_oeffnen()
+        Ed.ZugriffskennwortAendernToolStripMenuItem.PerformClick()
+        Assert.Equal("Bitte altes Kennwort eingeben!", Ed.gb_Passwort.Text)
+        Ed.tb_Passwort.Text = "0000"
+        Klick(Ed.bn_Passwort)
+        Assert.Equal("Bitte altes Kennwort eingeben!", Ed.gb_Passwort.Text)
+        For Each Eingabe As String In {"4711", "abcd", "abcd"}
+            Ed.tb_Passwort.Text = Eingabe
+            Klick(Ed.bn_Passwort)
+        Next
+        Assert.Equal("Kennwort geänder!", Ed.gb_Passwort.Text)
+        Assert.Equal("abcd", Start.Passworttext)
+        Assert.StartsWith("abcd", File.ReadAllText(Datenordner() & "\Spiel des Wissens\Editor.txt"))
+        Klick(Ed.bn_Passwort)
+        Assert.False(Ed.gb_Passwort.Visible)
+    End Sub
+
+End Class
