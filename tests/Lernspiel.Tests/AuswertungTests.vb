@@ -21,6 +21,7 @@ Public Class AuswertungTests
     <Fact>
     Sub Auswertung_je_Spieler_mit_Lob_und_Ergebnisdatei()
         Spiel_mit_Katalog("pb_m_2", "pb_w_4")
+        Klick(Start.lb_Musik)
         Blatt_durchspielen()
         Dim a As WindowsApplication1.Auswertung = Auswertung()
         Assert.True(a.Visible)
@@ -28,7 +29,11 @@ Public Class AuswertungTests
         Assert.StartsWith("Lieber Mr. Big," & vbCr & vbCr & "Am ", a.lb_Auswertung.Text)
         Assert.EndsWith("Fachgebiet Erdkunde, Fragenkatalog Deutschland von 6 Fragen 6 Fragen  richtig beantwortet, das sind 100 Prozent.", a.lb_Auswertung.Text)
         Assert.Equal(File.ReadAllText("Anweisungen/Auswertung_1.txt"), a.lb_Note.Text)
+        Assert.True(a.Timer1.Enabled)
         Assert.False(a.bn_Neues_Spiel.Visible)
+        Assert.False(a.pb_Lob.Visible)
+        Assert.False(a.gb_fertig.Visible)
+        Assert.Equal(New Drawing.Size(790, 566), a.ClientSize)
         ' über 93 Prozent erst das Lob, ein Klick darauf führt weiter
         Klick(a.bn_Weiter)
         Assert.True(a.pb_Lob.Visible)

@@ -153,11 +153,26 @@ Public Class EditorTests
         Ed.tb_Kreuz1.Text = "X"
         Klick(Ed.bn_abschliessen)
         Assert.Equal("Eine Frage wurde als 3. Frage eingefügt.", Ed.lb_Aufforderung.Text)
+        ' Frage ändern
+        Ed.FrageAendernToolStripMenuItem.PerformClick()
+        Ed.tb_Frage_MC.Text = "Wie heißt der längste Fluss in Deutschland?"
+        Klick(Ed.bn_abschliessen)
+        Assert.Equal("Die 3. Frage wurde geändert.", Ed.lb_Aufforderung.Text)
+        ' Lückentext einfügen
+        Ed.LueckentextToolStripMenuItem.PerformClick()
+        Ed.rt_Text.Text = "Hamburg liegt an der Elbe."
+        Ed.rt_Text.Select(21, 4)
+        Klick(Ed.bn_Luecke)
+        Klick(Ed.bn_abschliessen)
+        Klick(Ed.bn_Unsinn)
+        Klick(Ed.bn_Anfangsbuchstabe)
+        Assert.Equal("Eine Frage wurde als 3. Frage eingefügt.", Ed.lb_Aufforderung.Text)
         ' speichern: die Bilder landen im Ordner Bilder des Katalogs
         Speichern_unter("Erdkunde", "Deutschland 2")
         Dim Ordner As String = Start.Pfad_zum_Speichern.Replace("\", "/") & "/Erdkunde/Deutschland 2/"
-        Assert.Equal("07MC01LT01MC02MC03LT02LT03MC04", File.ReadAllText(Ordner & "Fragen.inf"))
-        Assert.Contains("02Wie heißt der längste Fluss?" & vbCrLf & "yyyX   ", File.ReadAllText(Ordner & "MC_Texte.txt"))
+        Assert.Equal("08MC01LT01LT02MC02MC03LT03LT04MC04", File.ReadAllText(Ordner & "Fragen.inf"))
+        Assert.Contains("02Wie heißt der längste Fluss in Deutschland?" & vbCrLf & "yyyX   ", File.ReadAllText(Ordner & "MC_Texte.txt"))
+        Assert.Contains("02Hamburg liegt an der ____." & vbCrLf & "yyy1" & vbCrLf & "Elbe|   |", File.ReadAllText(Ordner & "L_Texte.txt"))
         Assert.Equal(New Drawing.Size(120, 90), New Drawing.Bitmap(Ordner & "Bilder/Karte.jpg").Size)
         Klick(Ed.bn_kopiert)
         ' Fragenkatalog entfernen und rückgängig

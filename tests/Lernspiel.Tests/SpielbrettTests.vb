@@ -20,6 +20,7 @@ Public Class SpielbrettTests
         Klick(Brett.bn_Wuerfeln)
         Assert.False(Brett.Visible)
         Assert.True(Blatt.Visible)
+        Assert.False(Blatt.bn_Auswertung.Visible)
         If Zielfeld > 0 Then Brett.Position(Brett.Spieler_am_Zug) = CShort(Zielfeld - Brett.Wurf)
         Frage_beantworten(richtig)
         If richtig Then Assert.Equal("Würfelspiel", Blatt.bn_weiter.Text)

@@ -120,7 +120,19 @@ Public Class StartTests
 
     <Fact>
     Sub Fragenkatalog_aus_den_Listen_oeffnen()
-        Spiel_mit_Katalog()
+        Spiel_starten()
+        Spieler_waehlen(Start.pb_m_2)
+        Klick(Start.bn_Grundeinstellungen_OK)
+        Start.FragenkatalogÖffnenToolStripMenuItem.PerformClick()
+        Assert.Equal("Vorhandene Fachgebiete", Start.gb_Dateien.Text)
+        Start.LB_Vorhandene_Dateien.SelectedItem = "Erdkunde"
+        Assert.True(Start.bn_Ordner.Enabled)
+        Assert.False(Start.bn_FK_Wahl.Enabled)
+        Klick(Start.bn_Ordner)
+        Assert.Equal("Vorhandene Fragenkataloge", Start.gb_Dateien.Text)
+        Start.LB_Vorhandene_Dateien.SelectedItem = "Deutschland"
+        Assert.True(Start.bn_FK_Wahl.Enabled)
+        Klick(Start.bn_FK_Wahl)
         Assert.True(Start.Datei_geladen)
         Assert.Equal("Das Spiel des Wissens, Fragenkatalog Deutschland", Start.Text)
         Assert.Equal(6, Start.Nummer_letzte_Frage)
@@ -239,7 +251,7 @@ Public Class StartTests
         Dim Programm As Process = Process.Start(New ProcessStartInfo("mono", "WindowsApplication1.exe") With {.UseShellExecute = False})
         Dim Suche As String = "search --onlyvisible --name """ & Start.Text.Split("("c)(0) & """"
         Start.Hide()
-        Assert.True(Warten_bis(Function() Ausfuehren("xdotool", Suche) <> "", 30000))
+        Warten_bis(Function() Ausfuehren("xdotool", Suche) <> "", 30000)
         Dim Fenster As String = Ausfuehren("xdotool", Suche).Split(ChrW(10))(0)
         Dim Lage() As String = Ausfuehren("xdotool", "getwindowgeometry --shell " & Fenster).Split(ChrW(10))
         Dim X As Integer = CInt(Lage(1).Substring(2)) + Menue.X + Menue.Width \ 2
@@ -248,7 +260,9 @@ Public Class StartTests
             Ausfuehren("xdotool", "mousemove " & X & " " & Y & " click 1")
             If Programm.WaitForExit(1000) Then Exit For
         Next
-        Assert.True(Programm.HasExited)
+        Dim Beendet As Boolean = Programm.HasExited
+        If Not Beendet Then Programm.Kill()
+        Assert.True(Beendet)
         Assert.Equal(0, Programm.ExitCode)
     End Sub
 

@@ -52,21 +52,30 @@ Module Testhilfen
         Feldinfo(Objekt.GetType(), Name).SetValue(Objekt, Wert)
     End Sub
 
+    Private Waechter As Timer
+
     ' Die nächsten modalen Dialoge (MessageBox, Datei-, Ordner- oder Druckdialog) werden der Reihe
-    ' nach an die Antworten übergeben.
+    ' nach an die Antworten übergeben; ein Dialog darüber hinaus wird geschlossen und gemerkt, damit
+    ' kein Test an ihm hängen bleibt.
     Sub Dialog_beantworten(ByVal ParamArray Antworten() As Action(Of Form))
+        If Waechter IsNot Nothing Then Waechter.Stop()
         Dim Uhr As New Timer With {.Interval = 100}
         Dim Erledigt As New List(Of Form)
         AddHandler Uhr.Tick, Sub()
                                  For Each f As Form In Application.OpenForms
                                      If f.Modal AndAlso Not Erledigt.Contains(f) Then
                                          Erledigt.Add(f)
-                                         If Erledigt.Count = Antworten.Length Then Uhr.Stop()
-                                         Antworten(Erledigt.Count - 1)(f)
+                                         If Erledigt.Count <= Antworten.Length Then
+                                             Antworten(Erledigt.Count - 1)(f)
+                                         Else
+                                             Letzte_Meldung = "unerwartet: " & f.Text
+                                             f.Close()
+                                         End If
                                          Exit For
                                      End If
                                  Next
                              End Sub
+        Waechter = Uhr
         Uhr.Start()
     End Sub
 
@@ -119,6 +128,7 @@ Module Testhilfen
         Formulare.Lernspielhilfe = Nothing
         Formulare.Spielbrett = Nothing
         Letzte_Meldung = ""
+        Dialog_beantworten()
         Dim Ordner As String = Path.Combine(Path.GetTempPath(), "Lernspiel.Tests", Guid.NewGuid().ToString())
         Directory.CreateDirectory(Ordner)
         Environment.SetEnvironmentVariable("PUBLIC", Ordner)

@@ -175,6 +175,15 @@ Public Class UebungsblattTests
         Assert.True(Warten_bis(Function() Blatt.pb_Hinweis.Image IsNot Nothing))
         Assert.True(Warten_bis(Function() Not Blatt.Timer1.Enabled))
         Assert.Null(Blatt.pb_Hinweis.Image)
+        ' Lob, Fehler und Lösung sprechen mit eigenen Tönen
+        Frage_beantworten(True)
+        Assert.True(Blatt.Timer1.Enabled)
+        Klick(Blatt.bn_weiter)
+        Assert.True(Warten_bis(Function() Not Blatt.Timer1.Enabled))
+        Klick(Array.Find({Blatt.lb_Lueckenwort_1, Blatt.lb_Lueckenwort_2, Blatt.lb_Lueckenwort_3, Blatt.lb_Lueckenwort_4, Blatt.lb_Lueckenwort_5, Blatt.lb_Lueckenwort_6}, Function(l) l.Text = "Bonn"))
+        Assert.True(Blatt.Timer1.Enabled)
+        Frage_beantworten(False)
+        Assert.True(Blatt.Timer1.Enabled)
     End Sub
 
 End Class
