@@ -1,18 +1,16 @@
-Imports System.IO
-
 ''' <summary>
 ''' Bilder werden über System.IO gelesen und geschrieben, so bleibt die Datei nicht gesperrt.
 ''' </summary>
 Module Bilddateien
 
     Function Bild_laden(ByVal Dateiname As String) As Bitmap
-        Return New Bitmap(New MemoryStream(File.ReadAllBytes(Dateiname)))
+        Return New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(Dateiname)))
     End Function
 
     Sub Bild_speichern(ByVal Bild As Image, ByVal Dateiname As String)
-        Using Speicher As New MemoryStream
+        Using Speicher As New IO.MemoryStream
             Bild.Save(Speicher, Imaging.ImageFormat.Jpeg)
-            File.WriteAllBytes(Dateiname, Speicher.ToArray())
+            IO.File.WriteAllBytes(Dateiname, Speicher.ToArray())
         End Using
     End Sub
 

@@ -1,5 +1,3 @@
-Imports System.Diagnostics
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ' Das Löschprogramm: Lizenzdatei weg, auf Wunsch der ganze Datenordner

@@ -21,9 +21,7 @@ Public Class EditorTests
 
     <Fact>
     Sub Editor_nur_mit_Zugriffskennwort()
-        Spiel_starten()
-        Spieler_waehlen(Start.pb_m_2)
-        Klick(Start.bn_Grundeinstellungen_OK)
+        Spiel_mit_Spielern()
         Start.FragenkatalogErstellenToolStripMenuItem.PerformClick()
         Assert.True(Start.gb_Passwort.Visible)
         Start.tb_Passwort.Text = "4712"
@@ -40,9 +38,7 @@ Public Class EditorTests
 
     <Fact>
     Sub Neuer_Fragenkatalog_wird_gespeichert_und_im_Spiel_geladen()
-        Spiel_starten()
-        Spieler_waehlen(Start.pb_m_2)
-        Klick(Start.bn_Grundeinstellungen_OK)
+        Spiel_mit_Spielern()
         Editor_oeffnen()
         ' Multiple Choice
         Klick(Ed.bn_MC_Text)

@@ -120,9 +120,7 @@ Public Class StartTests
 
     <Fact>
     Sub Fragenkatalog_aus_den_Listen_oeffnen()
-        Spiel_starten()
-        Spieler_waehlen(Start.pb_m_2)
-        Klick(Start.bn_Grundeinstellungen_OK)
+        Spiel_mit_Spielern()
         Start.FragenkatalogÖffnenToolStripMenuItem.PerformClick()
         Assert.Equal("Vorhandene Fachgebiete", Start.gb_Dateien.Text)
         Start.LB_Vorhandene_Dateien.SelectedItem = "Erdkunde"
@@ -157,9 +155,7 @@ Public Class StartTests
 
     <Fact>
     Sub Fragenkatalog_durchsuchen()
-        Spiel_starten()
-        Spieler_waehlen(Start.pb_m_2)
-        Klick(Start.bn_Grundeinstellungen_OK)
+        Spiel_mit_Spielern()
         Dim Katalog As String = Path.Combine(Datenordner(), "Spiel des Wissens", "Fragenkataloge", "Erdkunde", "Deutschland")
         Katalog = Path.GetFullPath(Katalog.Replace("\", "/"))
         ' ohne Ordner über dem Fachgebiet abgelehnt
@@ -180,9 +176,7 @@ Public Class StartTests
 
     <Fact>
     Sub Ungueltiger_Fragenkatalog_wird_abgelehnt()
-        Spiel_starten()
-        Spieler_waehlen(Start.pb_m_2)
-        Klick(Start.bn_Grundeinstellungen_OK)
+        Spiel_mit_Spielern()
         Directory.CreateDirectory(Start.Pfad_zum_Speichern & "\Erdkunde\Leer")
         Start.FragenkatalogÖffnenToolStripMenuItem.PerformClick()
         Start.LB_Vorhandene_Dateien.SelectedItem = "Erdkunde"
@@ -230,9 +224,7 @@ Public Class StartTests
 
     <Fact>
     Sub Info_zeigt_die_Texte()
-        Spiel_starten()
-        Spieler_waehlen(Start.pb_m_2)
-        Klick(Start.bn_Grundeinstellungen_OK)
+        Spiel_mit_Spielern()
         Start.ÜberDasLernspielToolStripMenuItem.PerformClick()
         Assert.True(Start.lb_Info1.Visible)
         Assert.Equal(File.ReadAllText("Anweisungen/WSS_Info_1.txt"), Start.lb_Info1.Text)

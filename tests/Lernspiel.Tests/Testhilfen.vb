@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports WindowsApplication1
-
 ' Hilfen für die Tests: Die Formulare sprechen über ihre Standardinstanzen (My.Forms) miteinander,
 ' deshalb gehen die Tests denselben Weg.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -160,12 +157,17 @@ Module Testhilfen
         Klick(Start.bn_FK_Wahl)
     End Sub
 
-    ' Spieler nach Figuren (ohne Angabe Mr. Big), Einstellungen bestätigt, Beispielkatalog geladen
-    Sub Spiel_mit_Katalog(ByVal ParamArray Figuren() As String)
+    ' Spieler nach Figuren (ohne Angabe Mr. Big), Grundeinstellungen bestätigt
+    Sub Spiel_mit_Spielern(ByVal ParamArray Figuren() As String)
         Spiel_starten()
         If Figuren.Length = 0 Then Figuren = {"pb_m_2"}
         Spieler_waehlen(Array.ConvertAll(Figuren, Function(n) CType(Element(Start, n), PictureBox)))
         Klick(Start.bn_Grundeinstellungen_OK)
+    End Sub
+
+    ' dazu der Beispielkatalog
+    Sub Spiel_mit_Katalog(ByVal ParamArray Figuren() As String)
+        Spiel_mit_Spielern(Figuren)
         Katalog_oeffnen()
     End Sub
 
