@@ -295,6 +295,7 @@ Partial Public Class Uebungsblatt
             lb_Kreuz3.Visible = False
             lb_Kreuz4.Visible = False
             tb_Kreuz1.Select()
+            Timer2.Enabled = True
             ' Printed sheets get no prompt text and no spoken instruction.
             If Not Ausgabe_Drucker Then
                 lb_Kommentar.Text = "Bitte Alles zuweisen, dann auf OK klicken"

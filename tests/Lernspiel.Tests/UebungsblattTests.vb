@@ -31,10 +31,12 @@ Public Class UebungsblattTests
         Assert.StartsWith("Ordne jedem Fluss", Blatt.lb_MC_Frage.Text)
         Assert.False(Blatt.lb_Kreuz1.Visible)
         Assert.NotNull(Blatt.pb_Zusatz.Image)
+        Assert.True(Blatt.Timer2.Enabled)
         For Versuch As Integer = 1 To 3
             For Each Eingabe As TextBox In {Blatt.tb_Kreuz1, Blatt.tb_Kreuz2, Blatt.tb_Kreuz3, Blatt.tb_Kreuz4}
                 Eingabe.Text = "A"
             Next
+            Assert.True(Warten_bis(Function() Not Blatt.Timer2.Enabled))
             Klick(Blatt.bn_Loesung)
             If Versuch < 3 Then Assert.Equal(Anweisung(8) & " lieber Mr. Big!", Blatt.lb_Aufforderung.Text)
         Next
