@@ -41,13 +41,12 @@ Public Class Spielbrett
         If Not Form_Start.Fragen_gestartet Then
             Form_Start.Fragen_gestartet = True
             Form_Start.S_Zaehler = Spieler_am_Zug
-            Uebungsblatt.Show()
         Else
             Uebungsblatt.S_Zaehler = Spieler_am_Zug
             Uebungsblatt.A_Zaehler = 1
             Uebungsblatt.Aufgaben_Stellen()
-            Uebungsblatt.Show()
         End If
+        Uebungsblatt.Show()
     End Sub
 
     Public Sub Fragen_beantwortet()

@@ -45,10 +45,6 @@ Module Testhilfen
         Return Feldinfo(Objekt.GetType(), Name).GetValue(Objekt)
     End Function
 
-    Sub Feld_setzen(ByVal Objekt As Object, ByVal Name As String, ByVal Wert As Object)
-        Feldinfo(Objekt.GetType(), Name).SetValue(Objekt, Wert)
-    End Sub
-
     Private Waechter As Timer
 
     ' Die nächsten modalen Dialoge (MessageBox, Datei-, Ordner- oder Druckdialog) werden der Reihe
