@@ -492,6 +492,9 @@ Public Class Auswertung
     Sub Datei_drucken()
         Dim Button As DialogResult = PD_Dialog.ShowDialog()
         If Button = Windows.Forms.DialogResult.OK Then
+            ' Mono's preview leaves its own print controller on the document; without this the
+            ' print after a preview would go into a preview again.
+            PD_Drucken.PrintController = New System.Drawing.Printing.StandardPrintController
             PD_Drucken.Print()
         End If
     End Sub

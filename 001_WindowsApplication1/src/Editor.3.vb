@@ -125,6 +125,9 @@ Partial Public Class Editor
             Next
             Frage_Antwort_LT(f, 6) = Sicherung_Frage_Antwort_LT(f, 6)
             Frage_Antwort_LT(f, 7) = Sicherung_Frage_Antwort_LT(f, 7)
+            For Spalte = 1 To 4
+                Anfangsbuchstabe(f, Spalte) = Sicherung_Anfangsbuchstabe(f, Spalte)
+            Next
             Loesungsmuster(f) = Sicherung_Loesungsmuster(f)
             Bewertung_MC(f) = Sicherung_Bewertung(f)
             Zusatzbilder_Pfad_MC(f) = Sicherung_Zusatzbilder_Pfad_MC(f)
@@ -387,6 +390,9 @@ Partial Public Class Editor
             Frage_Antwort_LT(i, 5) = Frage_Antwort_LT(i + 1, 5)
             Frage_Antwort_LT(i, 6) = Frage_Antwort_LT(i + 1, 6)
             Frage_Antwort_LT(i, 7) = Frage_Antwort_LT(i + 1, 7)
+            For k As Short = 1 To 4
+                Anfangsbuchstabe(i, k) = Anfangsbuchstabe(i + 1, k)
+            Next
             Bewertung_LT(i) = Bewertung_LT(i + 1)
             Zusatzbilder_LT(i) = Zusatzbilder_LT(i + 1)
             Zusatzbilder_Pfad_LT(i) = Zusatzbilder_Pfad_LT(i + 1)
@@ -482,6 +488,9 @@ Partial Public Class Editor
             Frage_Antwort_LT(r + 1, 5) = Frage_Antwort_LT(r, 5)
             Frage_Antwort_LT(r + 1, 6) = Frage_Antwort_LT(r, 6)
             Frage_Antwort_LT(r + 1, 7) = Frage_Antwort_LT(r, 7)
+            For k As Short = 1 To 4
+                Anfangsbuchstabe(r + 1, k) = Anfangsbuchstabe(r, k)
+            Next
             Bewertung_LT(r + 1) = Bewertung_LT(r)
             Zusatzbilder_LT(r + 1) = Zusatzbilder_LT(r)
             Zusatzbilder_Pfad_LT(r + 1) = Zusatzbilder_Pfad_LT(r)

@@ -249,7 +249,7 @@ Partial Public Class Editor
             If Frage_eingefuegt Then
                 Frage_eingefuegt = False
                 bn_vorwaerts.Visible = True
-                bn_zurueck.Visible = True
+                If Fragenzaehler > 1 Then bn_zurueck.Visible = True
                 lb_Aufforderung.Text = "Eine Frage wurde als " & Fragenzaehler & ". Frage eingefügt."
             End If
             If Aenderung Then

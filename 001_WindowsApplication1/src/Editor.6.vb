@@ -458,7 +458,7 @@ Partial Public Class Editor
         If Fragenzaehler > Anzahl_Aufgaben Then
             Fragenzaehler = CShort(Fragenzaehler - 1)
         Else
-            Fragenart = Fragenummern(Fragenzaehler, 1)
+            Fragenart = Fragenkennung
             If Fragenart = "MC" Then
                 Frage_Loeschen_MC()
             Else

@@ -295,8 +295,8 @@ Partial Public Class Form_Start
             lb_Aufgabenzahl.Text = "Fragenbereich: " + CType(Fragenanfang, String) + " - " + CType(Fragenende, String)
             lb_AZahl.Text = "Fragenzahl: " + CType(Anzahl_Aufgaben, String)
             ' NumericUpDown.Value throws ArgumentOutOfRangeException outside Minimum to Maximum,
-            ' so Anzahl_der_Fragen must lie within the control's range.
-            nd_Ende_Aufgaben.Value = CDec(Anzahl_Aufgaben)
+            ' so Fragenende must lie within the control's range.
+            nd_Ende_Aufgaben.Value = CDec(Fragenende)
         Else
 
         End If

@@ -616,6 +616,9 @@ Partial Public Class Uebungsblatt
         Fragenzaehler = Fragenanfang
         Druckseite = 1
         If ergebnis = System.Windows.Forms.DialogResult.OK Then
+            ' Mono's preview leaves its own print controller on the document; without this the
+            ' print after a preview would go into a preview again.
+            PD_Drucken.PrintController = New System.Drawing.Printing.StandardPrintController
             PD_Drucken.Print()
         End If
     End Sub

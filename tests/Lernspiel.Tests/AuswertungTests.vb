@@ -73,7 +73,7 @@ Public Class AuswertungTests
         a.VorschauToolStripMenuItem.PerformClick()
         Assert.Equal(1, Vorschauseiten)
         Dialog_beantworten(AddressOf Dialog_OK)
-        Dim Text As String = Gedruckt(Sub() a.DruckerToolStripMenuItem.PerformClick(), a.PD_Drucken)
+        Dim Text As String = Gedruckt(Sub() a.DruckerToolStripMenuItem.PerformClick())
         Assert.Contains("Lieber Mr. Big,", Text)
         Assert.Contains("Richtig beantwortete Fragen:", Text)
     End Sub

@@ -21,7 +21,7 @@ Public Class DruckTests
         Blatt.VorschauToolStripMenuItem.PerformClick()
         Assert.Equal(1, Vorschauseiten)
         Dialog_beantworten(AddressOf Dialog_OK)
-        Dim Text As String = Gedruckt(Sub() Blatt.DruckenToolStripMenuItem.PerformClick(), Blatt.PD_Drucken)
+        Dim Text As String = Gedruckt(Sub() Blatt.DruckenToolStripMenuItem.PerformClick())
         Assert.Contains("Probe Erdkunde", Text)
         Assert.Contains("Welche Städte liegen in Deutschland?", Text)
         Assert.Contains("Lückenwörter:", Text)
@@ -30,7 +30,7 @@ Public Class DruckTests
         Assert.DoesNotContain("Rhein mündet", Text)
         Assert.DoesNotContain("4.", Text)
         Dialog_beantworten(AddressOf Dialog_OK)
-        Text = Gedruckt(Sub() Blatt.DruckenLoesungenToolStripMenuItem.PerformClick(), Blatt.PD_Drucken)
+        Text = Gedruckt(Sub() Blatt.DruckenLoesungenToolStripMenuItem.PerformClick())
         Assert.Contains("<Berlin>", Text)
         Assert.Contains("<Bundesländer>", Text)
     End Sub
@@ -62,7 +62,7 @@ Public Class DruckTests
         Hilfe.cb_Inhalt.SelectedItem = "Würfelspiel"
         Assert.Equal("Würfelspiel", Hilfe.cb_Inhalt.Text)
         Dialog_beantworten(AddressOf Dialog_OK)
-        Dim Text As String = Gedruckt(Sub() Klick(Hilfe.bn_Drucken), Hilfe.Hilfe_drucken)
+        Dim Text As String = Gedruckt(Sub() Klick(Hilfe.bn_Drucken))
         Assert.Contains("Hilfe zu: Würfelspiel", Text)
         Klick(Hilfe.bn_Ende)
         Assert.True(Hilfe.IsDisposed)

@@ -19,6 +19,17 @@ Public Class EditorTests
         Klick(Ed.bn_sichern_1)
     End Sub
 
+    ' Bearbeiten > Frage einfügen > Lückentext mit einer Lücke, ohne Zusatzwort und Anfangsbuchstaben
+    Shared Sub Lueckentext_einfuegen()
+        Ed.LueckentextToolStripMenuItem.PerformClick()
+        Ed.rt_Text.Text = "Hamburg liegt an der Elbe."
+        Ed.rt_Text.Select(21, 4)
+        Klick(Ed.bn_Luecke)
+        Klick(Ed.bn_abschliessen)
+        Klick(Ed.bn_Unsinn)
+        Klick(Ed.bn_Anfangsbuchstabe)
+    End Sub
+
     <Fact>
     Sub Editor_nur_mit_Zugriffskennwort()
         Spiel_mit_Spielern()
@@ -155,13 +166,7 @@ Public Class EditorTests
         Klick(Ed.bn_abschliessen)
         Assert.Equal("Die 3. Frage wurde geändert.", Ed.lb_Aufforderung.Text)
         ' Lückentext einfügen
-        Ed.LueckentextToolStripMenuItem.PerformClick()
-        Ed.rt_Text.Text = "Hamburg liegt an der Elbe."
-        Ed.rt_Text.Select(21, 4)
-        Klick(Ed.bn_Luecke)
-        Klick(Ed.bn_abschliessen)
-        Klick(Ed.bn_Unsinn)
-        Klick(Ed.bn_Anfangsbuchstabe)
+        Lueckentext_einfuegen()
         Assert.Equal("Eine Frage wurde als 3. Frage eingefügt.", Ed.lb_Aufforderung.Text)
         ' speichern: die Bilder landen im Ordner Bilder des Katalogs
         Speichern_unter("Erdkunde", "Deutschland 2")
@@ -183,6 +188,40 @@ Public Class EditorTests
         Klick(Ed.bn_Speichern_Nein)
         Assert.True(Start.Visible)
         Assert.False(Start.Datei_geladen)
+    End Sub
+
+    ' Die Anfangsbuchstaben-Kennungen der Lückentexte im gespeicherten Katalog, der Reihe nach
+    Shared Function Gespeicherte_Anfangsbuchstaben() As String()
+        Ed.FragenkatalogSpeichernToolStripMenuItem.PerformClick()
+        Klick(Ed.bn_kopiert)
+        Dim Datei As String = Start.Pfad_zum_Speichern.Replace("\", "/") & "/Erdkunde/Deutschland/L_Texte.txt"
+        Return Array.FindAll(File.ReadAllLines(Datei), Function(z) z.StartsWith("xxx"))
+    End Function
+
+    <Fact>
+    Sub Einfuegen_Abbruch_und_Loeschen_behalten_Reihenfolge_und_Anfangsbuchstaben()
+        Spiel_mit_Katalog()
+        Editor_oeffnen()
+        Dim Reihenfolge As String = Start.Pfad_zum_Speichern.Replace("\", "/") & "/Erdkunde/Deutschland/Fragen.inf"
+        ' Multiple Choice einfügen und abbrechen: der Katalog bleibt, wie er war
+        Klick(Ed.bn_vorwaerts)
+        Ed.MultipleChoiceToolStripMenuItem.PerformClick()
+        Klick(Ed.bn_Erstellen_Abbruch)
+        Assert.Equal({"xxx1000", "xxx0000", "xxx0000"}, Gespeicherte_Anfangsbuchstaben())
+        Assert.Equal("06MC01LT01MC02LT02LT03MC03", File.ReadAllText(Reihenfolge))
+        ' Lückentext als 1. Frage: kein Zurück, die Anfangsbuchstaben wandern mit ihren Fragen
+        Klick(Ed.bn_zurueck)
+        Lueckentext_einfuegen()
+        Assert.Equal("Eine Frage wurde als 1. Frage eingefügt.", Ed.lb_Aufforderung.Text)
+        Assert.False(Ed.bn_zurueck.Visible)
+        Assert.Equal({"xxx0000", "xxx1000", "xxx0000", "xxx0000"}, Gespeicherte_Anfangsbuchstaben())
+        Assert.Equal("07LT01MC01LT02MC02LT03LT04MC03", File.ReadAllText(Reihenfolge))
+        ' löschen und rückgängig
+        Ed.Frage_LoeschenToolStripMenuItem.PerformClick()
+        Klick(Ed.bn_kopiert)
+        Assert.Equal({"xxx1000", "xxx0000", "xxx0000"}, Gespeicherte_Anfangsbuchstaben())
+        Ed.RueckgaengigToolStripMenuItem.PerformClick()
+        Assert.Equal({"xxx0000", "xxx1000", "xxx0000", "xxx0000"}, Gespeicherte_Anfangsbuchstaben())
     End Sub
 
     <Fact>

@@ -206,6 +206,12 @@ Public Class StartTests
         Assert.Equal("Fragenbereich: 2 - 6", Start.lb_Aufgabenzahl.Text)
         Assert.Equal("Fragenzahl: 5", Start.lb_AZahl.Text)
         Klick(Start.bn_Grundeinstellungen_OK)
+        ' erneut geöffnet, zeigt der Dialog den gewählten Bereich und nimmt ihn an
+        Klick(Start.lb_Aufgabenzahl)
+        Klick(Start.bn_Anzahl_Aufgaben)
+        Assert.False(Start.gb_Anzahl_Aufgaben.Visible)
+        Assert.Equal(6, CInt(Start.Fragenende))
+        Klick(Start.bn_Grundeinstellungen_OK)
         Start.Lernspiel_startenMenueItem.PerformClick()
         Assert.StartsWith("Die Hauptstadt von Deutschland ist B", Blatt.rt_Text.Text)
         Assert.Equal("Beantwortete Fragen: 0 von 5", Blatt.lb_Geloeste_Aufgaben.Text)

@@ -205,11 +205,10 @@ Module Testhilfen
     End Sub
 
     ' Druckt auf dem PDF-Drucker (CUPS) und gibt den Text der entstandenen PDF-Datei zurück.
-    Function Gedruckt(ByVal Drucken As Action, ByVal Dokument As Drawing.Printing.PrintDocument) As String
+    Function Gedruckt(ByVal Drucken As Action) As String
         Dim Ablage As String = Path.Combine(Environ("HOME"), "PDF")
         Directory.CreateDirectory(Ablage)
         Dim Beginn As DateTime = DateTime.Now.AddSeconds(-1)
-        Dokument.PrintController = New Drawing.Printing.StandardPrintController
         Drucken()
         Dim Neu As String = Nothing
         Assert.True(Warten_bis(Function()
