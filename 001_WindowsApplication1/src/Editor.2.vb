@@ -39,7 +39,7 @@ Partial Public Class Editor
         ' Fragenkatalog Editor starten
         If Datei_geladen = True Then ' Die Datei muss in den Editor geladen werden.
             '----------- Wichtig die Aufzeichnungen des vorherigen Programmteils in den Editor weitergeben. -------------
-            Anzahl_Aufgaben = Form_Start.Anzahl_Aufgaben
+            Anzahl_Aufgaben = Form_Start.Nummer_letzte_Frage
             Katalogname = Form_Start.Katalogname
             Fachgebiet = Form_Start.Fachgebiet
             Me.Text = "Editor, Fragenkatalog: " & Katalogname & " aus dem Fachgebiet " & Fachgebiet & "."

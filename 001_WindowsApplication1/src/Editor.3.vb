@@ -345,7 +345,7 @@ Partial Public Class Editor
         Anzahl_Aufgaben -= 1
 
         lb_Meldung.Text = "Frage gelöscht."
-        If Anzahl_Aufgaben <= 1 Then bn_zurueck.Visible = False Else bn_zurueck.Visible = True
+        If Fragenzaehler <= 1 Then bn_zurueck.Visible = False Else bn_zurueck.Visible = True
         gb_Kopiert.Visible = True
         bn_kopiert.Select()
     End Sub

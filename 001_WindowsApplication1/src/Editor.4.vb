@@ -165,9 +165,9 @@ Partial Public Class Editor
         If Fragenzaehler = Anzahl_Aufgaben Then bn_vorwaerts.Visible = False 'Eine Vorwärts Knopf muss inaktiv gestellt werden, wenn die Frage mit der höchsten Nummer (= der Anzahl der Aufgaben) angezeigt wird, und umgekehrt.
         Frage_geloescht = True
         Anzahl_Aufgaben -= 1
-        ' The count is checked after the decrement. For example, cutting from 3 questions leaves
-        ' 2, so the back button stays visible. Cutting from 2 leaves 1, so it is hidden.
-        If Anzahl_Aufgaben <= 1 Then
+        ' The back button shows only when an earlier question is left to go back to, so it is
+        ' hidden at question 1 however many questions remain.
+        If Fragenzaehler <= 1 Then
             bn_zurueck.Visible = False
         Else
             bn_zurueck.Visible = True

@@ -201,6 +201,11 @@ Public Class EditorTests
     <Fact>
     Sub Einfuegen_Abbruch_und_Loeschen_behalten_Reihenfolge_und_Anfangsbuchstaben()
         Spiel_mit_Katalog()
+        ' der Fragenbereich 2 bis 6 kürzt den Katalog im Editor nicht
+        Klick(Start.lb_Aufgabenzahl)
+        Start.nd_Anfang_Aufgaben.Value = 2
+        Klick(Start.bn_Anzahl_Aufgaben)
+        Klick(Start.bn_Grundeinstellungen_OK)
         Editor_oeffnen()
         Dim Reihenfolge As String = Start.Pfad_zum_Speichern.Replace("\", "/") & "/Erdkunde/Deutschland/Fragen.inf"
         ' Multiple Choice einfügen und abbrechen: der Katalog bleibt, wie er war
@@ -216,12 +221,16 @@ Public Class EditorTests
         Assert.False(Ed.bn_zurueck.Visible)
         Assert.Equal({"xxx0000", "xxx1000", "xxx0000", "xxx0000"}, Gespeicherte_Anfangsbuchstaben())
         Assert.Equal("07LT01MC01LT02MC02LT03LT04MC03", File.ReadAllText(Reihenfolge))
-        ' löschen und rückgängig
+        ' löschen und rückgängig, dann ausschneiden: an der 1. Frage kein Zurück
         Ed.Frage_LoeschenToolStripMenuItem.PerformClick()
         Klick(Ed.bn_kopiert)
+        Assert.False(Ed.bn_zurueck.Visible)
         Assert.Equal({"xxx1000", "xxx0000", "xxx0000"}, Gespeicherte_Anfangsbuchstaben())
         Ed.RueckgaengigToolStripMenuItem.PerformClick()
         Assert.Equal({"xxx0000", "xxx1000", "xxx0000", "xxx0000"}, Gespeicherte_Anfangsbuchstaben())
+        Ed.FrageAusschneidenToolStripMenuItem.PerformClick()
+        Klick(Ed.bn_kopiert)
+        Assert.False(Ed.bn_zurueck.Visible)
     End Sub
 
     <Fact>
