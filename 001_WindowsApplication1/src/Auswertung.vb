@@ -171,7 +171,7 @@ Public Class Auswertung
         Else
             Dim Pluralform_Frage As String
             Pluralform_Frage = " Frage"
-            If geloest(S_Zaehler) = 1 Then
+            If Anzahl_Aufgaben = 1 Then
                 Pluralform_Frage = Pluralform_Frage + " "
             Else
                 Pluralform_Frage = Pluralform_Frage + "n "
@@ -201,7 +201,7 @@ Public Class Auswertung
         For Nr_Frage = 1 To Anzahl_Aufgaben
             ' Every number from 1 to Anzahl_Aufgaben that is not found in the answered list is
             ' reported as not correct.
-            Position = Beantw_Fragen(S_Zaehler).IndexOf("Frage " + CStr(CInt(Nr_Frage)))
+            Position = Beantw_Fragen(S_Zaehler).IndexOf("Frage " + CStr(CInt(Nr_Frage)) + ",")
             If Position < 0 Then
                 TA_Frage_nicht_okay = TA_Frage_nicht_okay + "Frage " + CStr(CInt(Nr_Frage))
                 TA_Frage_nicht_okay = TA_Frage_nicht_okay + ", "
@@ -482,12 +482,13 @@ Public Class Auswertung
             obererRand = obererRand + zeilenhöhe
         Loop While ((obererRand + zeilenhöhe) <= e.MarginBounds.Bottom And Druckzeile <= Anz_Zeilen)
 
-        If Druckzeile < Anz_Zeilen Then
+        If Druckzeile <= Anz_Zeilen Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
             Druckzeile = 1
         End If
+        Printfont.Dispose()
     End Sub
     Sub Datei_drucken()
         Dim Button As DialogResult = PD_Dialog.ShowDialog()
@@ -500,7 +501,7 @@ Public Class Auswertung
     End Sub
     ''' <summary>
     ''' The buttons stay disabled while saving. They come back on cancel, or after bn_fertig is
-    ''' clicked.
+    ''' clicked; Weiter only while a player is left.
     ''' </summary>
     Sub Datei_speichern()
         Knoepfe_weg()
@@ -535,7 +536,7 @@ Public Class Auswertung
     ''' The help entry is chosen by mode, the same way as in the Hilfe menu.
     ''' </summary>
     Sub Knoepfe_sichtbar()
-        bn_Weiter.Enabled = True
+        bn_Weiter.Enabled = S_Zaehler < AZ_Spieler
         bn_Abbrechen.Enabled = True
         bn_Neues_Spiel.Enabled = True
         If Zeitgrenze = True Then

@@ -282,6 +282,7 @@ Partial Public Class Editor
     End Sub
 
     Private Sub bn_sichern2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_sichern_2.Click
+        If Name_gueltig(tb_speichern.Text) = False Then Exit Sub
         bn_sichern_2.Visible = False
         gb_sichern.Visible = False
         Name_Fragenkatalog = tb_speichern.Text

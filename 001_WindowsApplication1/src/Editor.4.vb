@@ -142,7 +142,6 @@ Partial Public Class Editor
         ' This must run before any deletion, while Fragenzaehler still points at the question
         ' being cut.
         Frage_kopieren()                   'Die Frage wird kopiert dh. in der der Zwischenablage gesichert,.
-        If Fragenzaehler = Anzahl_Aufgaben Then Fragenzaehler -= 1 'Wenn die Frage mit der höchsten Frage-Nr gelöscht werden soll, muss der Fragen-Zeiger vor-zurück gestellt werden.
 
         ' Fragenzaehler_MC or Fragenzaehler_LT must be set to the array index before
         ' Frage_Loeschen_MC or Frage_Loeschen_LT is called.
@@ -153,6 +152,7 @@ Partial Public Class Editor
             Fragenzaehler_LT = Fragenummern(Fragenzaehler, 2)
             Frage_Loeschen_LT()
         End If
+        If Fragenzaehler = Anzahl_Aufgaben Then Fragenzaehler -= 1 'Wenn die Frage mit der höchsten Frage-Nr gelöscht wurde, muss der Fragen-Zeiger vor-zurück gestellt werden.
         ' After the deletion the type at Fragenzaehler is read again, because the position can now
         ' hold a question of the other type.
         If Fragenummern(Fragenzaehler, 1) = "MC" Then
@@ -294,8 +294,8 @@ Partial Public Class Editor
         Form_Start.Fragenende = CShort(Anzahl_Aufgaben)
         Form_Start.Gesamtpunktzahl = 0
         For Zaehler As Short = 1 To 50
-            Form_Start.Bewertung_MC(Zaehler) = CShort(Bewertung_MC(Zaehler))
-            Form_Start.Bewertung_LT(Zaehler) = CShort(Bewertung_LT(Zaehler))
+            Form_Start.Bewertung_MC(Zaehler) = CShort(Val(Bewertung_MC(Zaehler)))
+            Form_Start.Bewertung_LT(Zaehler) = CShort(Val(Bewertung_LT(Zaehler)))
             ' The total adds the MC and LT score of every slot, and empty scores count as 0. For
             ' example, MC slot 1 = "3" and LT slot 1 = "2" adds 5. With no questions the total
             ' stays 0.
@@ -373,6 +373,7 @@ Partial Public Class Editor
 
     Sub LT_aktivieren()
         LT_Felder_zurueck()
+        MC_Felder_loeschen()
         tb_Lueckenwort_1.Visible = True
         tb_Lueckenwort_2.Visible = True
         tb_Lueckenwort_3.Visible = True

@@ -49,12 +49,12 @@ Partial Public Class Editor
 
     ''' <summary>
     ''' Walks backwards from the current question and returns the per-type number of the nearest
-    ''' question of the given kind. Returns 0 when the counter is 1 or less, or when no such
+    ''' question of the given kind. Returns 0 when the counter is below 1, or when no such
     ''' question exists.
     ''' </summary>
     Public Function Fragenzaehler_suchen(ByVal Kennung As String) As Short
         Fragenzaehler_suchen = 0
-        If Fragenzaehler > 1 Then
+        If Fragenzaehler >= 1 Then
             For i = Fragenzaehler To 1 Step -1
                 If Fragenummern(i, 1) = Kennung Then
                     Fragenzaehler_suchen = Fragenummern(i, 2)

@@ -8,7 +8,7 @@ Partial Public Class Editor
         Dim Fragetext As String
         Dim Lueckenwort As String
         Dim Position As Short
-        Dim Unterstriche As String = "___________________________________________________________"
+        Dim Unterstriche As String = New String("_"c, rt_Text.TextLength)
         Fragetext = rt_Text.Text
         Restl = CShort(Len(Fragetext))
         Lueckenwort = rt_Text.SelectedText
@@ -165,7 +165,9 @@ Partial Public Class Editor
         End If
 
         Restl = CShort(Len(rt_Text.Text))
-        For Textlaenge = CShort(Position + 1) To Restl
+        ' A gap at the very end of the text runs up to Restl.
+        Restlaenge = CShort(Restl - Position)
+        For Textlaenge = CShort(Position + 1) To CShort(Restl - 1)
             Zeichen = CChar(rt_Text.Text.Substring(Textlaenge, 1))
             If Not CStr(Zeichen) = "_" Then
                 Wortende = Textlaenge

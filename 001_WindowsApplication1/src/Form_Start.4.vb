@@ -189,7 +189,7 @@ Partial Public Class Form_Start
         Else
             gb_Brettspiel.Enabled = False
             AufgabenDruckenToolStripMenuItem.Enabled = True
-            If Datei_geladen Then gb_Fragen_wiederholen.Enabled = True
+            If Datei_geladen And Not Modus Then gb_Fragen_wiederholen.Enabled = True
         End If
         bn_Spielerzahl_Bild.Enabled = False
     End Sub

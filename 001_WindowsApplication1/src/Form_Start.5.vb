@@ -144,7 +144,7 @@ Partial Public Class Form_Start
                             Pfad_zum_Speichern = Sicherung_Pfad
                             bn_FK_Wahl.Enabled = False
                             bn_Ordner.Enabled = False
-                            LW = 11
+                            LW = 11 : Menue_aktivieren()
                             MessageBox.Show("Kein gültiger Pfad, Bildname oder Grafik nicht vorhanden!", ex.Message)
                             Exit Sub
                         End Try

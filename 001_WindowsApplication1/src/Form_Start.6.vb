@@ -170,7 +170,7 @@ Partial Public Class Form_Start
                 Zeitgrenze = False
 
                 gb_Fragen_wiederholen.Enabled = False
-                rb_Fragen_wiederholen_nein.Enabled = True
+                rb_Fragen_wiederholen_nein.Checked = True
                 Fragen_wiederholen = False
             Else
                 UebungenToolStripMenuItem1.Enabled = True
@@ -462,6 +462,7 @@ Partial Public Class Form_Start
                 Brettspiel = True
                 lb_Wuerfelspiel.Image = Bild_laden(Pfad + "\Bilder\Wuerfelspiel.jpg")
                 UebungenToolStripMenuItem1.Text = "Übungsmodus"
+                Modus = False
                 Zeitgrenze = False
                 UebungenToolStripMenuItem1.Enabled = False
                 AufgabenDruckenToolStripMenuItem.Enabled = False

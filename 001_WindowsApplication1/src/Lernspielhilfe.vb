@@ -237,6 +237,7 @@ Public Class Lernspielhilfe
         'Kopfzeile
         e.Graphics.DrawString("Hilfe zu: " & Inhalt(Hilfenummer), myFont, Brushes.Black, PositionX, PositionY)
         e.Graphics.DrawImage(pb_Hilfe.Image, PositionX, PositionY + 50)
+        myFont.Dispose()
     End Sub
 
     Private Sub bn_Drucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Drucken.Click

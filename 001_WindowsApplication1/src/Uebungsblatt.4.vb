@@ -420,8 +420,11 @@ Partial Public Class Uebungsblatt
         ' overwritten by the word.
         If Anfangsbuchstabe(Fragenummern(Fragenzaehler, 2), Lueckenzaehler) = "1" Then Anfang_Luecke = Anfang_Luecke - 1
         Rechte_Grenze = Len(rt_Text.Text)
+        ' A gap at the very end of the text runs up to Rechte_Grenze.
+        Text_E_A = Rechte_Grenze
+        Laenge = Rechte_Grenze - Anfang_Luecke
 
-        For punkt = Anfang_Luecke + 1 To Rechte_Grenze
+        For punkt = Anfang_Luecke + 1 To Rechte_Grenze - 1
 
             Textzeichen_1 = rt_Text.Text.Substring(punkt, 1)
             If Textzeichen_1 <> "_" Then
@@ -510,8 +513,11 @@ Partial Public Class Uebungsblatt
         Anfang_Luecke = rt_Text.Text.IndexOf("_")
         If Anfangsbuchstabe(Fragenummern(Fragenzaehler, 2), Lueckenzaehler) = "1" Then Anfang_Luecke = Anfang_Luecke - 1
         Rechte_Grenze = Len(rt_Text.Text)
+        ' A gap at the very end of the text runs up to Rechte_Grenze.
+        Text_E_A = Rechte_Grenze
+        Laenge = Rechte_Grenze - Anfang_Luecke
 
-        For punkt = Anfang_Luecke + 1 To Rechte_Grenze
+        For punkt = Anfang_Luecke + 1 To Rechte_Grenze - 1
 
             Textzeichen_1 = rt_Text.Text.Substring(punkt, 1)
             If Textzeichen_1 <> "_" Then

@@ -44,6 +44,7 @@ Partial Public Class Uebungsblatt
             e.Graphics.DrawString(Titel, Drucker_Normal, Brushes.Black, Halber_Seitenrand - 30, Zeichen)
             ' Only page 1 draws the solution letters in this 14-point font. Later pages keep
             ' Courier New 12.
+            Drucker_Normal.Dispose()
             Drucker_Normal = New Font("Comic Sans MS", 14)
             Zeichen = Zeichen + 30
         End If
@@ -249,6 +250,9 @@ Zusatzbild_ausdrucken_beendet_LT:
         Anmerkung_Seitenzahl = "Seite " & CStr(Druckseite)
         If Korrektur = True Then Anmerkung_Seitenzahl = "Lösungen, " & Anmerkung_Seitenzahl
         e.Graphics.DrawString(Anmerkung_Seitenzahl, Drucker_Hilfsbuchstaben, Brushes.Black, Halber_Seitenrand + 300, e.MarginBounds.Bottom + 30)
+        Drucker_Normal.Dispose()
+        Drucker_Fragen.Dispose()
+        Drucker_Hilfsbuchstaben.Dispose()
 
         Druckseite = Druckseite + 1 'nachdem erste Seite gedruckt wurde
     End Sub
@@ -282,7 +286,11 @@ Zusatzbild_ausdrucken_beendet_LT:
                 Text = verdoppeln(Text)
             End If
 
-            Text_in_Druckvorlage(Text, 55)
+            If Zusatzbilder_Pfad_LT(Fragenummern(Fragenzaehler, 2)) = "kein Bild" Then
+                Text_in_Druckvorlage(Text, 70)
+            Else
+                Text_in_Druckvorlage(Text, 50)
+            End If
             ' One extra line is counted on top of the wrapped lines, plus 45 for the gap-word
             ' list. For example, 3 lines with the list give (3 + 1) * 30 + 45 = 165.
             Laenge_naechste_Frage = Laenge_naechste_Frage + (Anz_Zeilen + 1) * 30
@@ -325,9 +333,10 @@ Zusatzbild_ausdrucken_beendet_LT:
             Lueckenposition_Beginn = CShort(Text.IndexOf("_")) 'ermitteln des Lückenbeginns
             Ausschnittende = CShort(Len(Text)) 'Ermittlung der Gesamtlängeder Frage
 
-            ' Every gap must be followed by at least one other character. A gap at the very end of
-            ' the text makes Substring read past the end.
-            For Zeichenanzahl = Lueckenposition_Beginn To Ausschnittende
+            ' A gap at the very end of the text runs up to Ausschnittende.
+            Lueckenposition_anfang = Ausschnittende
+            Lueckenlaenge = Ausschnittende - Lueckenposition_Beginn
+            For Zeichenanzahl = Lueckenposition_Beginn To Ausschnittende - 1
                 'Lückenende suchen weil unabhängig von Lückenlängebei falsch selbstdefinierten Texten (in Texteditor!)
                 Zeichen = CChar(Text.Substring(Zeichenanzahl, 1))
                 If Zeichen <> "_" Then
@@ -393,7 +402,10 @@ Zusatzbild_ausdrucken_beendet_LT:
             Ausschnittende = CShort(Len(Text_Lueckenfuellen)) 'Gesamtlänge des Textausschnittes, der zu bearbeiten ist ermitteln
 
             'zur Ermittlung der Längung der Lücke
-            For Zeichenanzahl = (Lueckenanfangs_index + 1) To Ausschnittende
+            ' A gap at the very end of the text runs up to Ausschnittende.
+            Lueckenposition_anfang = Ausschnittende
+            Lueckenlaenge = Ausschnittende - Lueckenanfangs_index
+            For Zeichenanzahl = (Lueckenanfangs_index + 1) To Ausschnittende - 1
                 'Lückenende suchen weil unabhängig von Lückenlänge bei falsch selbstdefinierten Texten (in Texteditor!)
                 zeichen = CChar(Text_Lueckenfuellen.Substring(Zeichenanzahl, 1))
 

@@ -27,6 +27,9 @@ Public Class Form1
         Dim di As New System.IO.DirectoryInfo(Pfad & "\Spiel des Wissens")
 
         For Each file In di.GetFiles
+            If file.IsReadOnly Then
+                file.Attributes = IO.FileAttributes.Normal
+            End If
             System.IO.File.Delete(Pfad & "\Spiel des Wissens\" & file.Name)
         Next
 

@@ -58,10 +58,45 @@ Public Class AuswertungTests
         Assert.False(a.bn_Neues_Spiel.Enabled)
         Klick(a.bn_fertig)
         Assert.True(a.bn_Neues_Spiel.Enabled)
+        Assert.False(a.bn_Weiter.Enabled)
         ' neues Spiel
         Klick(a.bn_Neues_Spiel)
         Assert.True(a.IsDisposed)
         Assert.True(Start.Visible)
+    End Sub
+
+    ' Zehn Fragen: die falsch beantwortete Frage 1 gilt nicht als richtig, weil Frage 10 richtig ist.
+    <Fact>
+    Sub Frage_1_falsch_und_Frage_10_richtig()
+        Spiel_mit_Katalog()
+        EditorTests.Editor_oeffnen()
+        Dim Ed As WindowsApplication1.Editor = Formulare.Editor
+        Ed.FrageKopierenToolStripMenuItem.PerformClick()
+        Klick(Ed.bn_kopiert)
+        For i As Integer = 1 To 4
+            Ed.AusDerZwischenablageToolStripMenuItem.PerformClick()
+            Klick(Ed.bn_kopiert)
+        Next
+        EditorTests.Speichern_unter("Erdkunde", "Zehn Fragen")
+        Klick(Ed.bn_kopiert)
+        Ed.BeendenToolStripMenuItem1.PerformClick()
+        Start.FragenkatalogÖffnenToolStripMenuItem.PerformClick()
+        Start.LB_Vorhandene_Dateien.SelectedItem = "Erdkunde"
+        Klick(Start.bn_Ordner)
+        Start.LB_Vorhandene_Dateien.SelectedItem = "Zehn Fragen"
+        Klick(Start.bn_FK_Wahl)
+        Assert.Equal(10, CInt(Start.Nummer_letzte_Frage))
+        Start.Lernspiel_startenMenueItem.PerformClick()
+        Do Until Blatt.bn_Auswertung.Visible
+            Frage_beantworten(CShort(Feld(Blatt, "Fragenzaehler")) > 1)
+            Klick(Blatt.bn_weiter)
+        Loop
+        Klick(Blatt.bn_Auswertung)
+        Dim Datei As String = Path.Combine(Environ("PUBLIC"), "Ergebnis.txt")
+        Dialog_beantworten(Sub(f) Dialogwahl(f, Datei))
+        Auswertung().DateiToolStripMenuItem.PerformClick()
+        Dim Zeilen() As String = Array.ConvertAll(File.ReadAllLines(Datei), Function(z) z.Trim())
+        Assert.Equal("Frage 1,", Zeilen(Array.IndexOf(Zeilen, "Nicht korrekt beantwortete Fragen:") + 1))
     End Sub
 
     <Fact>

@@ -3,7 +3,9 @@ Public Class DruckTests
 
     <Fact>
     Sub Arbeitsblatt_mit_gewaehlten_Fragen_und_Loesungen()
-        Spiel_mit_Katalog()
+        Spiel_mit_Spielern()
+        Luecke_am_Textende()
+        Katalog_oeffnen()
         Start.AufgabenDruckenToolStripMenuItem.PerformClick()
         Assert.True(Start.Ausgabe_Drucker)
         Start.Lernspiel_startenMenueItem.PerformClick()

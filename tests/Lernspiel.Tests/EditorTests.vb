@@ -30,6 +30,17 @@ Public Class EditorTests
         Klick(Ed.bn_Anfangsbuchstabe)
     End Sub
 
+    ' Auswahlfrage mit vier Flüssen, der erste ist richtig
+    Shared Sub Fluesse_eintragen(ByVal Frage As String)
+        Ed.tb_Frage_MC.Text = Frage
+        Ed.tb_MC_Antwort_1.Text = "Rhein"
+        Ed.tb_MC_Antwort_2.Text = "Elbe"
+        Ed.tb_MC_Antwort_3.Text = "Main"
+        Ed.tb_MC_Antwort_4.Text = "Weser"
+        Ed.tb_Kreuz1.Text = "X"
+        Klick(Ed.bn_abschliessen)
+    End Sub
+
     <Fact>
     Sub Editor_nur_mit_Zugriffskennwort()
         Spiel_mit_Spielern()
@@ -116,12 +127,25 @@ Public Class EditorTests
 
     <Fact>
     Sub Geladenen_Fragenkatalog_bearbeiten()
-        Spiel_mit_Katalog()
+        Spiel_mit_Spielern()
+        Luecke_am_Textende()
+        Katalog_oeffnen()
         Editor_oeffnen()
         Assert.Equal("Editor, Fragenkatalog: Deutschland aus dem Fachgebiet Erdkunde.", Ed.Text)
         Assert.Equal("Welche Städte liegen in Deutschland?", Ed.tb_Frage_MC.Text)
         Assert.Equal("X X ", Ed.tb_Kreuz1.Text & Ed.tb_Kreuz2.Text & Ed.tb_Kreuz3.Text & Ed.tb_Kreuz4.Text)
         Klick(Ed.bn_vorwaerts)
+        Assert.Equal("Die Hauptstadt von Deutschland ist B_____", Ed.rt_Text.Text)
+        ' Frage ändern: die Lücke am Textende bekommt ihr Wort zurück
+        Ed.FrageAendernToolStripMenuItem.PerformClick()
+        Assert.Equal("Die Hauptstadt von Deutschland ist Berlin", Ed.rt_Text.Text)
+        Ed.rt_Text.Select(35, 6)
+        Klick(Ed.bn_Luecke)
+        Klick(Ed.bn_abschliessen)
+        Klick(Ed.bn_Unsinn)
+        Ed.cb_Luecke_1.Checked = True
+        Klick(Ed.bn_Anfangsbuchstabe)
+        Assert.Equal("Die 2. Frage wurde geändert.", Ed.lb_Aufforderung.Text)
         Assert.Equal("Die Hauptstadt von Deutschland ist B_____ .", Ed.rt_Text.Text)
         Klick(Ed.bn_vorwaerts)
         Assert.NotNull(Ed.pb_Zusatz.Image)
@@ -152,13 +176,7 @@ Public Class EditorTests
         Klick(Ed.bn_kopiert)
         ' Multiple Choice einfügen
         Ed.MultipleChoiceToolStripMenuItem.PerformClick()
-        Ed.tb_Frage_MC.Text = "Wie heißt der längste Fluss?"
-        Ed.tb_MC_Antwort_1.Text = "Rhein"
-        Ed.tb_MC_Antwort_2.Text = "Elbe"
-        Ed.tb_MC_Antwort_3.Text = "Main"
-        Ed.tb_MC_Antwort_4.Text = "Weser"
-        Ed.tb_Kreuz1.Text = "X"
-        Klick(Ed.bn_abschliessen)
+        Fluesse_eintragen("Wie heißt der längste Fluss?")
         Assert.Equal("Eine Frage wurde als 3. Frage eingefügt.", Ed.lb_Aufforderung.Text)
         ' Frage ändern
         Ed.FrageAendernToolStripMenuItem.PerformClick()
@@ -231,6 +249,40 @@ Public Class EditorTests
         Ed.FrageAusschneidenToolStripMenuItem.PerformClick()
         Klick(Ed.bn_kopiert)
         Assert.False(Ed.bn_zurueck.Visible)
+        ' an der letzten Frage ausschneiden: sie geht, die vorletzte wird gezeigt
+        For i As Integer = 1 To 5
+            Klick(Ed.bn_vorwaerts)
+        Next
+        Assert.Equal("Welche Farben hat die deutsche Flagge?", Ed.tb_Frage_MC.Text)
+        Ed.FrageAusschneidenToolStripMenuItem.PerformClick()
+        Klick(Ed.bn_kopiert)
+        Assert.Equal("Der Rhein mündet in die _______ .", Ed.rt_Text.Text)
+        Assert.False(Ed.tb_Frage_MC.Visible)
+        Gespeicherte_Anfangsbuchstaben()
+        Assert.Equal("05MC01LT01MC02LT02LT03", File.ReadAllText(Reihenfolge))
+        ' bis auf eine Frage löschen: eine neue Auswahlfrage danach bekommt die nächste Nummer
+        For i As Integer = 1 To 4
+            Ed.Frage_LoeschenToolStripMenuItem.PerformClick()
+            Klick(Ed.bn_kopiert)
+        Next
+        Klick(Ed.bn_vorwaerts)
+        Klick(Ed.bn_MC_Text)
+        Fluesse_eintragen("Welcher Fluss fließt durch Köln?")
+        Gespeicherte_Anfangsbuchstaben()
+        Assert.Equal("02MC01MC02", File.ReadAllText(Reihenfolge))
+        Assert.Contains("01Welche Städte liegen in Deutschland?", File.ReadAllText(Reihenfolge.Replace("Fragen.inf", "MC_Texte.txt")))
+    End Sub
+
+    <Fact>
+    Sub Luecke_ueber_mehr_als_59_Zeichen()
+        Spiel_mit_Spielern()
+        Editor_oeffnen()
+        Klick(Ed.bn_LT_Text)
+        Ed.rt_Text.Text = "Die Elbe entspringt im Riesengebirge und mündet bei Cuxhaven in die Nordsee."
+        Ed.rt_Text.Select(4, 71)
+        Klick(Ed.bn_Luecke)
+        Assert.Equal("Die " & New String("_"c, 71) & ".", Ed.rt_Text.Text)
+        Assert.Equal("Elbe entspringt im Riesengebirge und mündet bei Cuxhaven in die Nordsee", Ed.tb_Lueckenwort_1.Text)
     End Sub
 
     <Fact>

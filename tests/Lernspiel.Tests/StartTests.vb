@@ -187,6 +187,13 @@ Public Class StartTests
         Assert.Equal("Leer ist kein gültiger Fragenkatalog!", Letzte_Meldung)
         Assert.False(Start.Datei_geladen)
         Assert.True(Start.LernspielToolStripMenuItem.Enabled)
+        ' ein fehlendes Bild einer Auswahlfrage: abgelehnt, das Menü bleibt bedienbar
+        File.Delete(Start.Pfad_zum_Speichern.Replace("\", "/") & "/Erdkunde/Deutschland/Bilder/Karte.jpg")
+        Dialog_beantworten(AddressOf Meldung_schliessen)
+        Katalog_oeffnen()
+        Assert.Equal("Kein gültiger Pfad, Bildname oder Grafik nicht vorhanden!", Letzte_Meldung)
+        Assert.False(Start.Datei_geladen)
+        Assert.True(Start.LernspielToolStripMenuItem.Enabled)
     End Sub
 
     <Fact>

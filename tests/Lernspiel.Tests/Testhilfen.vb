@@ -153,6 +153,12 @@ Module Testhilfen
         Klick(Start.bn_FK_Wahl)
     End Sub
 
+    ' Der Lückentext der 2. Frage, von Hand so geändert, dass seine Lücke bis ans Textende reicht
+    Sub Luecke_am_Textende()
+        Dim Datei As String = Start.Pfad_zum_Speichern.Replace("\", "/") & "/Erdkunde/Deutschland/L_Texte.txt"
+        File.WriteAllText(Datei, File.ReadAllText(Datei).Replace("B_____ .", "B_____"))
+    End Sub
+
     ' Spieler nach Figuren (ohne Angabe Mr. Big), Grundeinstellungen bestätigt
     Sub Spiel_mit_Spielern(ByVal ParamArray Figuren() As String)
         Spiel_starten()

@@ -51,10 +51,12 @@ Public Class UebungsblattTests
 
     <Fact>
     Sub Lueckentext_durch_Anklicken()
-        Spiel_mit_Katalog()
+        Spiel_mit_Spielern()
+        Luecke_am_Textende()
+        Katalog_oeffnen()
         Start.Lernspiel_startenMenueItem.PerformClick()
         Frage_beantworten(True) : Klick(Blatt.bn_weiter)
-        Assert.Equal("Die Hauptstadt von Deutschland ist B_____ .", Blatt.rt_Text.Text)
+        Assert.Equal("Die Hauptstadt von Deutschland ist B_____", Blatt.rt_Text.Text)
         Assert.Equal("2. Frage: Lieber Mr. Big" & Anweisung(6), Blatt.lb_Aufforderung.Text)
         Dim Woerter As New List(Of String)
         For i As Integer = 1 To 6
@@ -70,7 +72,7 @@ Public Class UebungsblattTests
         Assert.Equal(Anweisung(8) & " lieber Mr. Big!", Blatt.lb_Aufforderung.Text)
         Assert.False(Bonn.Enabled)
         Frage_beantworten(True)
-        Assert.Equal("Die Hauptstadt von Deutschland ist Berlin .", Blatt.rt_Text.Text)
+        Assert.Equal("Die Hauptstadt von Deutschland ist Berlin", Blatt.rt_Text.Text)
         Assert.StartsWith("Richtig, Mr. Big", Blatt.lb_Aufforderung.Text)
         Assert.Equal("6 Punkte", Blatt.lb_Punkte.Text)
         Klick(Blatt.bn_weiter)
@@ -153,6 +155,10 @@ Public Class UebungsblattTests
         Spiel_mit_Katalog()
         Start.UebungenToolStripMenuItem1.PerformClick()
         Assert.Equal("Testmodus", Start.UebungenToolStripMenuItem1.Text)
+        ' eine neue Spielerwahl im Testmodus bietet keine Fragenwiederholung an
+        Start.SpielerToolStripMenuItem1.PerformClick()
+        Spieler_waehlen(Start.pb_m_2)
+        Assert.False(Start.gb_Fragen_wiederholen.Enabled)
         Start.Lernspiel_startenMenueItem.PerformClick()
         Assert.True(Start.gb_Zeit.Visible)
         Start.nd_Zeitwahl.Value = 2
