@@ -80,11 +80,7 @@ Public Class AuswertungTests
         EditorTests.Speichern_unter("Erdkunde", "Zehn Fragen")
         Klick(Ed.bn_kopiert)
         Ed.BeendenToolStripMenuItem1.PerformClick()
-        Start.FragenkatalogÖffnenToolStripMenuItem.PerformClick()
-        Start.LB_Vorhandene_Dateien.SelectedItem = "Erdkunde"
-        Klick(Start.bn_Ordner)
-        Start.LB_Vorhandene_Dateien.SelectedItem = "Zehn Fragen"
-        Klick(Start.bn_FK_Wahl)
+        Katalog_oeffnen("Erdkunde", "Zehn Fragen")
         Assert.Equal(10, CInt(Start.Nummer_letzte_Frage))
         Start.Lernspiel_startenMenueItem.PerformClick()
         Do Until Blatt.bn_Auswertung.Visible

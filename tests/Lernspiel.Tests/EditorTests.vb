@@ -109,11 +109,7 @@ Public Class EditorTests
         Ed.BeendenToolStripMenuItem1.PerformClick()
         Assert.True(Start.Visible)
         ' das Spiel liest, was der Editor geschrieben hat
-        Start.FragenkatalogÖffnenToolStripMenuItem.PerformClick()
-        Start.LB_Vorhandene_Dateien.SelectedItem = "Geschichte"
-        Klick(Start.bn_Ordner)
-        Start.LB_Vorhandene_Dateien.SelectedItem = "Mauerfall"
-        Klick(Start.bn_FK_Wahl)
+        Katalog_oeffnen("Geschichte", "Mauerfall")
         Assert.True(Start.Datei_geladen)
         Assert.Equal(2, CInt(Start.Nummer_letzte_Frage))
         Assert.Equal("Wann fiel die Mauer?", Start.Frage_Antwort_MC(1, 0))

@@ -145,11 +145,11 @@ Module Testhilfen
         Klick(Start.bn_Spielerzahl_Bild)
     End Sub
 
-    Sub Katalog_oeffnen()
+    Sub Katalog_oeffnen(Optional ByVal Fachgebiet As String = "Erdkunde", Optional ByVal Katalog As String = "Deutschland")
         Start.FragenkatalogÖffnenToolStripMenuItem.PerformClick()
-        Start.LB_Vorhandene_Dateien.SelectedItem = "Erdkunde"
+        Start.LB_Vorhandene_Dateien.SelectedItem = Fachgebiet
         Klick(Start.bn_Ordner)
-        Start.LB_Vorhandene_Dateien.SelectedItem = "Deutschland"
+        Start.LB_Vorhandene_Dateien.SelectedItem = Katalog
         Klick(Start.bn_FK_Wahl)
     End Sub
 
