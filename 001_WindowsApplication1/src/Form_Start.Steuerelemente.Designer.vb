@@ -1,6 +1,7 @@
 Partial Class Form_Start
     Inherits System.Windows.Forms.Form
 
+#Region "Designer Components"
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents ÜbungenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Kleines1x1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -55,5 +56,6 @@ Partial Class Form_Start
     Friend WithEvents bn_FK_Abbruch As System.Windows.Forms.Button
     Friend WithEvents bn_FK_Wahl As System.Windows.Forms.Button
     Friend WithEvents nd_Ende_Aufgaben As System.Windows.Forms.NumericUpDown
+#End Region
 
 End Class
