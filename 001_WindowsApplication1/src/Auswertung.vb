@@ -458,7 +458,7 @@ Public Class Auswertung
     ''' Druckzeile persists across pages, so each page continues where the last one stopped. It is
     ''' reset to 1 after the last page so a later preview or print starts from the top.
     ''' </summary>
-    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PD_Drucken.PrintPage
+    Private Sub PD_Drucken_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PD_Drucken.PrintPage
         PD_Vorschau.Width = 600
         PD_Vorschau.Height = 800
         PD_Vorschau.SetDesktopLocation(0, 0)

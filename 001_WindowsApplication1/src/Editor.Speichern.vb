@@ -6,7 +6,7 @@ Partial Public Class Editor
     '==================================================================
 
     '----------------------- Anfangswerte ----------------------------------------------
-    Private Sub Form5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Editor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 
     Public Sub Anfangswerte() ' In der Prozedur Editor_Start_Click müssen einige Variablen auf die entsprechenden Werte des Startformulars gebracht werden.

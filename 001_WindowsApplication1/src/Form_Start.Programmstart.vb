@@ -3,7 +3,7 @@ Imports System.IO
 Partial Public Class Form_Start
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Start_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' All picture, sound and password paths are built from the current working directory, so
         ' the program must be started with its own folder as working directory; otherwise
@@ -293,7 +293,7 @@ Partial Public Class Form_Start
 
     End Sub
 
-    Private Sub Lernspiel_startenToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lernspiel_startenMenueItem.Click
+    Private Sub Lernspiel_startenMenueItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lernspiel_startenMenueItem.Click
         LW = 11
         Testen_oder_Lernen(Modus)
     End Sub

@@ -379,7 +379,7 @@ Partial Public Class Form_Start
         lb_Info1.Visible = True
     End Sub
 
-    Private Sub ÜbungenToolStripMenuItem1_Click( _
+    Private Sub UebungenToolStripMenuItem1_Click( _
     ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles UebungenToolStripMenuItem1.Click
         ' Test mode cannot be entered while printing or the board game is on.

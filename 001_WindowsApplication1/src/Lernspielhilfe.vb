@@ -14,7 +14,7 @@ Public Class Lernspielhilfe
     Friend Hilfekennung As Short
 
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Lernspielhilfe_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Hilfe_kurziel As String
 
         Pfad = Form_Start.Pfad
@@ -159,8 +159,8 @@ Public Class Lernspielhilfe
         Hilfenummer = Nummer_feststellen(cb_Inhalt.Text)
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb_Inhalt.SelectedIndexChanged
-        ' Relies on the list order matching Inhalt, which the copy in Form1_Load ensures.
+    Private Sub cb_Inhalt_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb_Inhalt.SelectedIndexChanged
+        ' Relies on the list order matching Inhalt, which the copy in Lernspielhilfe_Load ensures.
         Hilfenummer = cb_Inhalt.SelectedIndex
         Hilfe_aufrufen()
     End Sub
@@ -228,7 +228,7 @@ Public Class Lernspielhilfe
     ''' Prints a single page, because HasMorePages stays False. A header with the current topic goes
     ''' at the top-left margin, and the shown image is drawn at its own size 50 units below it.
     ''' </summary>
-    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles Hilfe_drucken.PrintPage
+    Private Sub Hilfe_drucken_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles Hilfe_drucken.PrintPage
         Dim PositionX, PositionY As Single
         Dim myFont As New Font("Microsoft Sans Serif", 12)
         Dim Rand As Single = 25 'Abstand Beginn vom Rand 

@@ -1,7 +1,7 @@
 Partial Public Class Uebungsblatt
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Uebungsblatt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'die private IMs des startfensters übernehmen
         Pfad = Form_Start.Pfad
         Kommentare_laden()

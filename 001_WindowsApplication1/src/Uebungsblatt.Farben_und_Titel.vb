@@ -173,12 +173,11 @@ Partial Public Class Uebungsblatt
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handles bn_Programmhilfe. It picks the help page from the screen
-    ''' state. In the printer branch: 54 while the title box is visible, 55 after the title is set,
-    ''' otherwise 51. In the other branch: 53 while bn_Auswertung is visible, 52 for an "MC"
-    ''' question, otherwise 50.
+    ''' Picks the help page from the screen state. In the printer branch: 54 while the title box is
+    ''' visible, 55 after the title is set, otherwise 51. In the other branch: 53 while
+    ''' bn_Auswertung is visible, 52 for an "MC" question, otherwise 50.
     ''' </summary>
-    Private Sub HilfeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Programmhilfe.Click
+    Private Sub bn_Programmhilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Programmhilfe.Click
         If Ausgabe_Drucker = True Then
             If gb_Titel_Arbeitsblatt.Visible = True Then
                 Lernspielhilfe.Hilfekennung = 54
