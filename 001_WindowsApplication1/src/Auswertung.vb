@@ -76,8 +76,6 @@ Public Class Auswertung
         Bildzaehler = 1
         AZ_Spieler = Form_Start.AZ_Spieler
         Anzahl_Aufgaben = Form_Start.Anzahl_Aufgaben
-        Dim Fragenende As Short
-        Fragenende = Fragenanfang + Anzahl_Aufgaben - 1
         Dim I As Short
         For I = 1 To 50
             Fragenummern(I, 1) = Form_Start.Fragenummern(I, 1)
@@ -469,9 +467,6 @@ Public Class Auswertung
         zeilenhöhe = Printfont.GetHeight(e.Graphics)
         linkerRand = e.MarginBounds.Left
         obererRand = e.MarginBounds.Top
-        Dim txtArray(Anz_Zeilen + 1) As String
-        Dim linieX As Single = e.MarginBounds.Left
-        Dim liniebreite As Single = e.MarginBounds.Width
 
         ' At least one line is drawn per page even if it does not fit.
         Do

@@ -211,7 +211,6 @@ Partial Public Class Editor
     Private Sub GrafikHinzufügenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GrafikHinzufügenToolStripMenuItem.Click     'Eine einzufügende Grafik suchen
         Dim Datei As String = ""
         Dim Pfad As String
-        Dim Dateiname_gesichert As String = ""
         Knoepfe_weg()                      'Die blauen Knöpfe werden ggf. gelöscht.
         Menue_deaktivieren()               'Das Menü wird ggf. zur Sicherheit einstweilig blockiert, damit nur diese Cursor-Funktion stattfindet
         LW = 84

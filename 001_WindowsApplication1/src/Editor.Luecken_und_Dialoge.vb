@@ -150,15 +150,12 @@ Partial Public Class Editor
     End Function
     Public Sub Luecke_in_Text(ByVal Lueckenwort As String, ByVal Zaehler As Short)
         Dim Restl As Short
-        Dim Wortende As Short = 0
         Dim Position As Short
         Dim Textlaenge As Short
         Dim Restlaenge As Short
         Dim Zeichen As Char = Chr(0)
-        Dim Anzahl As Short
         Restl = 0
         Restlaenge = 0
-        Anzahl = 0
         Position = CShort(rt_Text.Text.IndexOf("_"))
         If Anfangsbuchstabe(CShort(Fragenummern(Fragenzaehler, 2)), Zaehler) = "1" Then
             Position = CShort(Position - 1)
@@ -170,7 +167,6 @@ Partial Public Class Editor
         For Textlaenge = CShort(Position + 1) To CShort(Restl - 1)
             Zeichen = CChar(rt_Text.Text.Substring(Textlaenge, 1))
             If Not CStr(Zeichen) = "_" Then
-                Wortende = Textlaenge
                 Restlaenge = CShort(Textlaenge - Position)
                 Exit For
             End If
@@ -315,7 +311,6 @@ Partial Public Class Editor
     End Function
     Public Sub Ordner()
         Dim Laufwerk As System.IO.DirectoryInfo
-        Dim I As Short = 1
         Dim Verzeichnisname As System.IO.DirectoryInfo
         Dim Ordner As Boolean
         Laufwerk = New System.IO.DirectoryInfo(Pfad_zum_Speichern)
@@ -336,7 +331,6 @@ Partial Public Class Editor
     End Sub
     Public Sub Dateinamen()
         Dim Laufwerk As System.IO.DirectoryInfo
-        Dim I As Short = 1
         Dim Verzeichnisname As System.IO.DirectoryInfo
         Dim Ordner As Boolean
         Laufwerk = New System.IO.DirectoryInfo(Pfad_zum_Speichern & "\" & Speicherordner)

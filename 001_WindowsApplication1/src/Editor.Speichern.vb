@@ -154,8 +154,6 @@ Partial Public Class Editor
     End Sub
 
     Public Sub FragenkatalogSpeichernUnter()
-        Dim Pfadname As String = ""
-        Dim Pfad_alternativ As String = ""
         gb_Dateien.Text = "Vorhandene Fachgebiete"
         Call Ordner()
         lb_speichern.Text = "Bitte einen Namen für das Fachgebiet eingeben."
@@ -169,7 +167,6 @@ Partial Public Class Editor
             ' This local hides the field, so the chosen folder reaches only Pfad_zum_Speichern and
             ' not Pfad_alternativ.
             Dim Pfad_alternativ As String = ""
-            Dim Pfad_OK As Boolean = False
             Using f As New FolderBrowserDialog
                 If f.ShowDialog = Windows.Forms.DialogResult.OK Then
                     Pfad_alternativ = f.SelectedPath

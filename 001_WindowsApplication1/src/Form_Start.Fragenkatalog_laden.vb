@@ -130,7 +130,6 @@ Partial Public Class Form_Start
             Gesamter_Fragentext = feld_MC
             Balken_ruecksetzen(Nummer_letzte_Frage)
             For j = 1 To Nummer_letzte_Frage Step 1
-                Dim Startzahl As Int16 : Startzahl = j
                 If Fragenummern(j, 1) = "MC" Then
                     MC_Texte_erstellen(MC_Text)
                     Gesamtpunktzahl += Bewertung_MC(MC_Text)
@@ -371,7 +370,6 @@ Partial Public Class Form_Start
     End Sub
 
     Private Sub pb_m_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_m_1.Click
-        Dim hinweis As String = ""
         ' Once gewaehlt reaches 4, no further avatar is taken. The picked box is disabled so the
         ' same avatar cannot be added twice.
         If gewaehlt = 4 Then
@@ -383,7 +381,6 @@ Partial Public Class Form_Start
     End Sub
 
     Private Sub pb_m_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_m_2.Click
-        Dim hinweis As String = ""
         If gewaehlt = 4 Then
             Exit Sub
         Else
@@ -394,7 +391,6 @@ Partial Public Class Form_Start
     End Sub
 
     Private Sub pb_m_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_m_3.Click
-        Dim hinweis As String = ""
         If gewaehlt = 4 Then
             Exit Sub
         Else
@@ -405,7 +401,6 @@ Partial Public Class Form_Start
     End Sub
 
     Private Sub pb_m_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_m_4.Click
-        Dim hinweis As String = ""
         If gewaehlt = 4 Then
             Exit Sub
         Else
@@ -416,7 +411,6 @@ Partial Public Class Form_Start
     End Sub
 
     Private Sub pb_m_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_m_5.Click
-        Dim hinweis As String = ""
         If gewaehlt = 4 Then
             Exit Sub
         Else
@@ -427,7 +421,6 @@ Partial Public Class Form_Start
     End Sub
 
     Private Sub pb_m_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_m_6.Click
-        Dim hinweis As String = ""
         If gewaehlt = 4 Then
             Exit Sub
         Else
@@ -438,7 +431,6 @@ Partial Public Class Form_Start
     End Sub
 
     Private Sub pb_w_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_w_1.Click
-        Dim hinweis As String = ""
         If gewaehlt = 4 Then
             Exit Sub
         Else
@@ -449,7 +441,6 @@ Partial Public Class Form_Start
     End Sub
 
     Private Sub pb_w_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_w_2.Click
-        Dim hinweis As String = ""
         If gewaehlt = 4 Then
             Exit Sub
         Else
@@ -460,7 +451,6 @@ Partial Public Class Form_Start
     End Sub
 
     Private Sub pb_w_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_w_3.Click
-        Dim hinweis As String = ""
         If gewaehlt = 4 Then
             Exit Sub
         Else
@@ -471,7 +461,6 @@ Partial Public Class Form_Start
     End Sub
 
     Private Sub pb_w_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_w_4.Click
-        Dim hinweis As String = ""
         If gewaehlt = 4 Then
             Exit Sub
         Else
@@ -482,7 +471,6 @@ Partial Public Class Form_Start
     End Sub
 
     Private Sub pb_w_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_w_5.Click
-        Dim hinweis As String = ""
         If gewaehlt = 4 Then
             Exit Sub
         Else
@@ -493,7 +481,6 @@ Partial Public Class Form_Start
     End Sub
 
     Private Sub pb_w_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_w_6.Click
-        Dim hinweis As String = ""
         If gewaehlt = 4 Then
             Exit Sub
         Else

@@ -80,13 +80,11 @@ Partial Public Class Form_Start
     Public Sub Fragenkataloge_kopieren()
 
 
-        Dim Fragsteller As Short
         Dim DirInfo_H1 As DirectoryInfo
         Dim DirInfo_H As DirectoryInfo
         Dim H_DirInfo_H As DirectoryInfo
         Dim ZielDirInfo_H As DirectoryInfo
 
-        Fragsteller = 1
         DirInfo_H1 = New DirectoryInfo(Pfad + "\Fragenkataloge")
         Dim Verzn As DirectoryInfo
         For Each Verzn In DirInfo_H1.GetDirectories

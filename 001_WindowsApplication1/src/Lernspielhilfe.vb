@@ -231,7 +231,6 @@ Public Class Lernspielhilfe
     Private Sub Hilfe_drucken_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles Hilfe_drucken.PrintPage
         Dim PositionX, PositionY As Single
         Dim myFont As New Font("Microsoft Sans Serif", 12)
-        Dim Rand As Single = 25 'Abstand Beginn vom Rand 
         PositionX = e.MarginBounds.Left
         PositionY = e.MarginBounds.Top
         'Kopfzeile

@@ -26,8 +26,7 @@ Partial Public Class Uebungsblatt
         Dim Drucker_Normal As New Font("Courier New", 12) 'Überschrift
         Dim Drucker_Fragen As New Font("Comic Sans MS", 12) 'Druckbuchstaben
         Dim Drucker_Hilfsbuchstaben As New Font("Microsoft Sans Serif", 10)
-        Dim Seitenrand, Blattrand_links, Blattrand_oben, Halber_Seitenrand As Single
-        Seitenrand = 25
+        Dim Blattrand_links, Blattrand_oben, Halber_Seitenrand As Single
 
         'Blattrandposition über der die Texte geschrieben werden soll
         Blattrand_links = e.MarginBounds.Left - 25 'dadurch dass man Ausdrucke links leichter abreisst --> wesentliche Rand zu juster
@@ -375,8 +374,8 @@ Zusatzbild_ausdrucken_beendet_LT:
         'Bei der Funktion werden die einzelnen Lückenwörter ermittelt und werden in spitzen Klammern in der Lücke dargestellt.
         '-----------------------------------------------------------------------------------------------------------------------------------------------------------------
 
-        Dim Lueckenanfangs_index As Short = 0, Lueckenposition_anfang As Short = 0
-        Dim Lueckenlaenge As Short, Restlaenge_nach_Luecke As Short, Ausschnittende As Short 'benötigte variablen zum Substring
+        Dim Lueckenanfangs_index As Short = 0
+        Dim Lueckenlaenge As Short, Ausschnittende As Short 'benötigte variablen zum Substring
         Dim Lueckenwort As String
         Dim Text_Lueckenfuellen As String
         Dim zeichen As Char 'ermöglicht die Unterscheidung zwischen Buchstaben und Lückenstrichen
@@ -384,7 +383,6 @@ Zusatzbild_ausdrucken_beendet_LT:
 
         Ausschnittende = 0
         Lueckenlaenge = 0
-        Restlaenge_nach_Luecke = 0
 
         Lueckenzahl = Frage_Antwort_LT(Fragenummern(Fragenzaehler, 2), 7)
         'Text wo gelöscht werden soll
@@ -403,23 +401,17 @@ Zusatzbild_ausdrucken_beendet_LT:
 
             'zur Ermittlung der Längung der Lücke
             ' A gap at the very end of the text runs up to Ausschnittende.
-            Lueckenposition_anfang = Ausschnittende
             Lueckenlaenge = Ausschnittende - Lueckenanfangs_index
             For Zeichenanzahl = (Lueckenanfangs_index + 1) To Ausschnittende - 1
                 'Lückenende suchen weil unabhängig von Lückenlänge bei falsch selbstdefinierten Texten (in Texteditor!)
                 zeichen = CChar(Text_Lueckenfuellen.Substring(Zeichenanzahl, 1))
 
                 If zeichen <> "_" Then 'solange Text
-                    Lueckenposition_anfang = Zeichenanzahl
                     Lueckenlaenge = Zeichenanzahl - Lueckenanfangs_index
                     Exit For
                 End If
 
             Next
-
-            'für die Indexpositionen im Text einen Ausschnitt nach der Lücke  ermitteln, damit nachfolgende Wörter nicht verloren gehen
-            Restlaenge_nach_Luecke = Ausschnittende - Lueckenlaenge - Lueckenanfangs_index
-
 
             'die Lücke auffüllen, indem die Unterstriche herausgelöscht werden (Remove) und das fehlende Wort eingesetzt wird (Insert)
             Text_Lueckenfuellen = Text_Lueckenfuellen.Remove(Lueckenanfangs_index, Lueckenlaenge)

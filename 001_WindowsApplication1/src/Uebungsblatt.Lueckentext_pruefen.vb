@@ -5,7 +5,6 @@ Partial Public Class Uebungsblatt
 
     Public Sub Loesung_pruefen_LT()
         Dim Eingabewort_1, Eingabewort_2 As String
-        Dim Eing_Loe_1, Eing_Loe_2 As Short
         ' In print mode nothing is checked. The current question's numbers are copied into the
         ' print list and the next question is set.
         If Ausgabe_Drucker = True Then
@@ -287,12 +286,7 @@ Partial Public Class Uebungsblatt
 
     End Sub
     Public Sub Ende_Pruefung()
-        Dim Durchgang, Anzahl As Short
-        If Lueckenzaehler > Lueckenzahl Then
-            Anzahl = Lueckenzahl
-        Else
-            Anzahl = Lueckenzaehler
-        End If
+        Dim Durchgang As Short
         ' Setting rt_Text.Text drops all character colouring, so every gap done so far is
         ' recoloured from its stored start and length. The loop stops at Lueckenzaehler - 1, the
         ' gaps counted as done.
