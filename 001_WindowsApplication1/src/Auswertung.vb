@@ -163,8 +163,8 @@ Public Class Auswertung
             Else
                 Pluralform_Minute = " Minuten "
             End If
-            Z3_Fragen_richtig = "in " + CStr(CInt(Zeit)) + Pluralform_Minute +
-            CStr(CInt(geloest(S_Zaehler))) + Z_Frage_richtig + "richtig beantwortet, "
+            Z3_Fragen_richtig = "in " + CStr(Zeit) + Pluralform_Minute +
+            CStr(geloest(S_Zaehler)) + Z_Frage_richtig + "richtig beantwortet, "
             Z_Prozent = "das sind " + CStr(PS) + " Prozent einer sehr guten Leistung."
         Else
             Dim Pluralform_Frage As String
@@ -177,8 +177,8 @@ Public Class Auswertung
             ' This gives the percentage with one decimal. For example, 7 of 9 gives 7000 / 9 =
             ' 777.8, which rounds to 778 and then becomes 77.8 percent.
             PS = Math.Round(geloest(S_Zaehler) * 1000 / Anzahl_Aufgaben) / 10
-            Z3_Fragen_richtig = "von " + CStr(CInt(Anzahl_Aufgaben)) + Pluralform_Frage +
-            CStr(CInt(geloest(S_Zaehler))) + Z_Frage_richtig + " richtig beantwortet, "
+            Z3_Fragen_richtig = "von " + CStr(Anzahl_Aufgaben) + Pluralform_Frage +
+            CStr(geloest(S_Zaehler)) + Z_Frage_richtig + " richtig beantwortet, "
             Z_Prozent = "das sind " + CStr(PS) + " Prozent."
         End If
         lb_Auswertung.Text = Z1_Gratulation + vbCr + Z2_Katalog + Z3_Fragen_richtig + Z_Prozent
@@ -199,9 +199,9 @@ Public Class Auswertung
         For Nr_Frage = 1 To Anzahl_Aufgaben
             ' Every number from 1 to Anzahl_Aufgaben that is not found in the answered list is
             ' reported as not correct.
-            Position = Beantw_Fragen(S_Zaehler).IndexOf("Frage " + CStr(CInt(Nr_Frage)) + ",")
+            Position = Beantw_Fragen(S_Zaehler).IndexOf("Frage " + CStr(Nr_Frage) + ",")
             If Position < 0 Then
-                TA_Frage_nicht_okay = TA_Frage_nicht_okay + "Frage " + CStr(CInt(Nr_Frage))
+                TA_Frage_nicht_okay = TA_Frage_nicht_okay + "Frage " + CStr(Nr_Frage)
                 TA_Frage_nicht_okay = TA_Frage_nicht_okay + ", "
             End If
         Next
@@ -209,11 +209,11 @@ Public Class Auswertung
             Ausdruck = Ausdruck + "Nicht korrekt beantwortete Fragen:   " + vbCr + TA_Frage_nicht_okay + "   " + vbCr + "   " + vbCr
         End If
         Punkte_Prozent()
-        Ausdruck = Ausdruck + "Von " + CStr(CInt(Erreichbare_Punkte)) + " erforderlichen Punkten hast du " + CStr(CInt(Punkte(S_Zaehler))) +
+        Ausdruck = Ausdruck + "Von " + CStr(Erreichbare_Punkte) + " erforderlichen Punkten hast du " + CStr(Punkte(S_Zaehler)) +
         " Punkte erreicht, das sind " + CStr(PS_Punkte) + " Prozent."
         Ausdruck = Ausdruck + "   " + vbCr + "   " + vbCr
         Ausdruck = Ausdruck + "Der Fragenkatalog " + Katalogname +
-        " enthält insgesamt " + CStr(CInt(Nummer_letzte_Frage)) + " Fragen. " + vbCr
+        " enthält insgesamt " + CStr(Nummer_letzte_Frage) + " Fragen. " + vbCr
         'Für die Datei bzw. den Drucker zusammenstellen
         Text_in_Array(Ausdruck)
         Dim Bezeichnung_Note, Letztes_Byte As String
@@ -377,7 +377,7 @@ Public Class Auswertung
             ' This estimates how many questions could be asked in the time limit, adding 0.5 and
             ' truncating so halves round up. For example, Grenze 2.5 and Zeit 3 gives Int(8.0) =
             ' 8. The result is then capped at the catalogue size.
-            Fragenzahl = CShort(Int(Grenze * Zeit + 0.5))
+            Fragenzahl = Int(Grenze * Zeit + 0.5)
             Fragenzahl = Math.Min(Nummer_letzte_Frage, Fragenzahl)
             Fragenende = Fragenanfang + Fragenzahl - 1
             For I = Fragenanfang To Fragenende
@@ -581,13 +581,13 @@ Public Class Auswertung
     Sub Anweisungen_laden()
         Dim I As Short
         For I = 1 To 4
-            Anweisungen_Auswertung(I) = File.ReadAllText(Pfad + "\Anweisungen\Auswertung_" + CStr(CInt(I)) + ".txt")
+            Anweisungen_Auswertung(I) = File.ReadAllText(Pfad + "\Anweisungen\Auswertung_" + CStr(I) + ".txt")
         Next
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' The timer ticks every 200 ms and cycles through frames 1 to 8. Each tick loads a new
         ' image from disk.
-        bild = Bild_laden(Pfad + "\Bilder\sprechen_" + CStr(CInt(Bildzaehler)) + ".jpg")
+        bild = Bild_laden(Pfad + "\Bilder\sprechen_" + CStr(Bildzaehler) + ".jpg")
         pb_Hinweis.Image = bild
         Bildzaehler = Bildzaehler + 1
         If Bildzaehler = 9 Then Bildzaehler = 1

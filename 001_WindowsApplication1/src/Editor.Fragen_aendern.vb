@@ -232,7 +232,7 @@ Partial Public Class Editor
         If Fragenummern(Fragenzaehler, 1) = "MC" Then
             LW = 814
             MC_Aenderbar()
-            lb_Aufforderung.Text = "Die " & CStr(Fragenzaehler) & ". Frage und die Auswahlantworten können jetzt geändert werden. Abschließend auf 'Bearbeitung beenden' klicken."
+            lb_Aufforderung.Text = "Die " & Fragenzaehler & ". Frage und die Auswahlantworten können jetzt geändert werden. Abschließend auf 'Bearbeitung beenden' klicken."
         Else
             LW = 815
             ' The order slot holds this question's index in the LT arrays. Column 7 of that row
@@ -369,7 +369,7 @@ Partial Public Class Editor
         ' The order list closes the gap. MC slots behind it lose one from their MC index, because
         ' their entries moved down in the MC arrays. Example: MC1, LT1, MC2, MC3 with the first
         ' deleted becomes LT1, MC1, MC2.
-        For j As Short = Fragenzaehler To CShort(Anzahl_Aufgaben)
+        For j As Short = Fragenzaehler To Anzahl_Aufgaben
             Fragenummern(j, 1) = Fragenummern(j + 1, 1)
             Fragenummern(j, 2) = Fragenummern(j + 1, 2)
             If Fragenummern(j, 1) = "MC" Then Fragenummern(j, 2) = CStr(CDbl(Fragenummern(j, 2)) - 1)
@@ -399,7 +399,7 @@ Partial Public Class Editor
         Next
         ' The order list closes the gap, and the later LT slots get their LT index lowered by one.
         ' MC indexes stay as they are.
-        For j As Short = Fragenzaehler To CShort(Anzahl_Aufgaben)
+        For j As Short = Fragenzaehler To Anzahl_Aufgaben
             Fragenummern(j, 1) = Fragenummern(j + 1, 1)
             Fragenummern(j, 2) = Fragenummern(j + 1, 2)
             If Fragenummern(j, 1) = "LT" Then Fragenummern(j, 2) = CStr(CDbl(Fragenummern(j, 2)) - 1)

@@ -447,9 +447,9 @@ Partial Public Class Editor
         MC_Text = ""
         For i As Short = 1 To Ende_MC
             If i < 10 Then
-                MC_Text = MC_Text & "0" & CStr(i)
+                MC_Text = MC_Text & "0" & i
             Else
-                MC_Text = MC_Text & CStr(i)
+                MC_Text = MC_Text & i
             End If
             MC_Text = MC_Text & Frage_Antwort_MC(i, 0) & vbCrLf & "yyy"
             MC_Text = MC_Text & Loesungsmuster(i) & vbCrLf
@@ -473,9 +473,9 @@ Partial Public Class Editor
         LT_Text = ""
         For i As Short = 1 To Ende_LT
             If i < 10 Then
-                LT_Text = LT_Text & "0" & CStr(i)
+                LT_Text = LT_Text & "0" & i
             Else
-                LT_Text = LT_Text & CStr(i)
+                LT_Text = LT_Text & i
             End If
             LT_Text = LT_Text & Frage_Antwort_LT(i, 0) & vbCrLf & "yyy"
             LT_Text = LT_Text & Frage_Antwort_LT(i, 7) & vbCrLf

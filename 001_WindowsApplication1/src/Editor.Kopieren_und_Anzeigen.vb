@@ -284,13 +284,13 @@ Partial Public Class Editor
         Dim Punkte_LT As Short = 0
         Form_Start.FragenkatalogErstellenToolStripMenuItem.Text = "Fragenkatalog bearbeiten"
         Form_Start.Lernspiel_startenMenueItem.Enabled = True
-        Form_Start.Anzahl_Aufgaben = CShort(Anzahl_Aufgaben)
-        Form_Start.Nummer_letzte_Frage = CShort(Anzahl_Aufgaben)
+        Form_Start.Anzahl_Aufgaben = Anzahl_Aufgaben
+        Form_Start.Nummer_letzte_Frage = Anzahl_Aufgaben
         Form_Start.Katalogname = Katalogname
         Form_Start.Fachgebiet = Fachgebiet
         ' The playable range is the whole catalog, from question 1 to Anzahl_Aufgaben.
         Form_Start.Fragenanfang = 1
-        Form_Start.Fragenende = CShort(Anzahl_Aufgaben)
+        Form_Start.Fragenende = Anzahl_Aufgaben
         Form_Start.Gesamtpunktzahl = 0
         For Zaehler As Short = 1 To 50
             Form_Start.Bewertung_MC(Zaehler) = CShort(Val(Bewertung_MC(Zaehler)))

@@ -12,7 +12,7 @@ Partial Public Class Editor
         Fragetext = rt_Text.Text
         Restl = CShort(Len(Fragetext))
         Lueckenwort = rt_Text.SelectedText
-        If CBool(rt_Text.Text = "") Or CBool(Lueckenwort = "") Then
+        If rt_Text.Text = "" Or Lueckenwort = "" Then
             Exit Sub
         End If
         If Lueckenzaehler = 0 Then
@@ -82,7 +82,7 @@ Partial Public Class Editor
             lb_Aufforderung.Text = "Bitte auf 'Bearbeitung beenden' klicken."
 
         Else
-            lb_Aufforderung.Text = "Bitte einen beliebigen Textteil für das " & CStr(Lueckenzaehler + 1) & " Lückenwort markieren. Anschließend auf 'OK' klicken. Alternativ auf 'Bearbeitung beenden' klicken."
+            lb_Aufforderung.Text = "Bitte einen beliebigen Textteil für das " & (Lueckenzaehler + 1) & " Lückenwort markieren. Anschließend auf 'OK' klicken. Alternativ auf 'Bearbeitung beenden' klicken."
         End If
     End Sub
     Public Function rt_Text_pruefen() As Object
@@ -166,7 +166,7 @@ Partial Public Class Editor
         Restlaenge = CShort(Restl - Position)
         For Textlaenge = CShort(Position + 1) To CShort(Restl - 1)
             Zeichen = CChar(rt_Text.Text.Substring(Textlaenge, 1))
-            If Not CStr(Zeichen) = "_" Then
+            If Not Zeichen = "_" Then
                 Restlaenge = CShort(Textlaenge - Position)
                 Exit For
             End If

@@ -211,7 +211,7 @@ Partial Public Class Form_Start
             alle_antworten = alle_antworten.Substring(Naechstes_yyy + 1)
         Next
         For j = 0 To 3 Step 1
-            Anfangsbuchstabe(Zahl, j + 1) = CChar(i_Anfangsbuchstaben.Substring(j, 1))
+            Anfangsbuchstabe(Zahl, j + 1) = i_Anfangsbuchstaben.Substring(j, 1)
         Next
 
         Gesamter_Fragentext = Gesamter_Fragentext.Substring(Naechstes_xxx + 9, Len(Gesamter_Fragentext) - Naechstes_xxx - 9)

@@ -294,7 +294,7 @@ Partial Public Class Form_Start
             lb_AZahl.Text = "Fragenzahl: " + CType(Anzahl_Aufgaben, String)
             ' NumericUpDown.Value throws ArgumentOutOfRangeException outside Minimum to Maximum,
             ' so Fragenende must lie within the control's range.
-            nd_Ende_Aufgaben.Value = CDec(Fragenende)
+            nd_Ende_Aufgaben.Value = Fragenende
         Else
 
         End If

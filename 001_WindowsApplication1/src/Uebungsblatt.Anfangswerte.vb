@@ -174,7 +174,7 @@ Partial Public Class Uebungsblatt
                 For index As Int16 = 1 To AZ_Spieler
                     ' Zeit is multiplied by 60000, so Zeit = 2.5 gives 150000; from Zeit = 35792
                     ' the product no longer fits CInt and overflows.
-                    Zeit_pro_Spieler(index) = CInt(Zeit * 60000L)
+                    Zeit_pro_Spieler(index) = Zeit * 60000L
                 Next index
                 Anzahl_Aufgaben = 10000 'Da Zeitablauf maßgebend, werden so lange Aufgaben gestellt, bis die Zeit um ist
                 lb_Zeitanzeige.Visible = True
@@ -299,13 +299,13 @@ Partial Public Class Uebungsblatt
             ' Printed sheets get no prompt text and no spoken instruction.
             If Not Ausgabe_Drucker Then
                 lb_Kommentar.Text = "Bitte Alles zuweisen, dann auf OK klicken"
-                lb_Aufforderung.Text = CStr(Zaehler) & ". Frage: " & Anrede & Spielerliste(S_Zaehler, 0) & Anweisungen_Uebungsblatt(2)
+                lb_Aufforderung.Text = Zaehler & ". Frage: " & Anrede & Spielerliste(S_Zaehler, 0) & Anweisungen_Uebungsblatt(2)
                 Aufforderung_sprechen("Uebung_2", 1410)
             End If
         Else
             If Not Ausgabe_Drucker Then
                 lb_Kommentar.Text = "Ankreuzen durch Mausklick, dann auf OK klicken"
-                lb_Aufforderung.Text = CStr(Zaehler) & ". Frage: " & Anrede & Spielerliste(S_Zaehler, 0) & Anweisungen_Uebungsblatt(3)
+                lb_Aufforderung.Text = Zaehler & ". Frage: " & Anrede & Spielerliste(S_Zaehler, 0) & Anweisungen_Uebungsblatt(3)
                 Aufforderung_sprechen("Uebung_3", 1570)
             End If
             lb_Kreuz1.Visible = True

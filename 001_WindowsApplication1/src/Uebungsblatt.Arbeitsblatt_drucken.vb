@@ -54,7 +54,7 @@ Partial Public Class Uebungsblatt
             Zeichen = Zeichen + 30
 
             'Ausdruck der korrekten Fragenummer in den Drucker
-            e.Graphics.DrawString(CStr(Fragenzaehler) & ".", Drucker_Fragen, Brushes.Black, Halber_Seitenrand, Zeichen)
+            e.Graphics.DrawString(Fragenzaehler & ".", Drucker_Fragen, Brushes.Black, Halber_Seitenrand, Zeichen)
 
             Fragenart = Fragenummern(Fragenzaehler, 1)
 
@@ -69,7 +69,7 @@ Partial Public Class Uebungsblatt
                 Text_in_Druckvorlage(Frage_Antwort_MC(Fragenummern(Fragenzaehler, 2), 0), 75)
 
 
-                Zeilenvorlage_vorher = CShort(Zeichen) 'Position vor dem Drucken der Frage merken
+                Zeilenvorlage_vorher = Zeichen 'Position vor dem Drucken der Frage merken
 
 
                 Dim ii As Short
@@ -95,7 +95,7 @@ Zusatzbild_ausdrucken_beendet:
                 For Spalte = 1 To 4
                     Druckzeile = Druckzeile + 1 'für die richtigen Informationswerte bei falscher Eingabe
 
-                    Antwort_Zeile_vorher = CShort(Zeichen)
+                    Antwort_Zeile_vorher = Zeichen
 
                     'bei der Korrektur wird der richtige Lösungsbuchstabe in die Checkbox gedruckt
                     If Korrektur = True Then e.Graphics.DrawString(Loesungsmuster(Fragenummern(Fragenzaehler, 2)).Substring(Spalte - 1, 1), Drucker_Normal, _
@@ -246,7 +246,7 @@ Zusatzbild_ausdrucken_beendet_LT:
         End If
 
         Dim Anmerkung_Seitenzahl As String
-        Anmerkung_Seitenzahl = "Seite " & CStr(Druckseite)
+        Anmerkung_Seitenzahl = "Seite " & Druckseite
         If Korrektur = True Then Anmerkung_Seitenzahl = "Lösungen, " & Anmerkung_Seitenzahl
         e.Graphics.DrawString(Anmerkung_Seitenzahl, Drucker_Hilfsbuchstaben, Brushes.Black, Halber_Seitenrand + 300, e.MarginBounds.Bottom + 30)
         Drucker_Normal.Dispose()
@@ -329,15 +329,15 @@ Zusatzbild_ausdrucken_beendet_LT:
             'Teilstücke vor und nach der Lücke übernehmen
             'z.B.: die lü_cke
 
-            Lueckenposition_Beginn = CShort(Text.IndexOf("_")) 'ermitteln des Lückenbeginns
-            Ausschnittende = CShort(Len(Text)) 'Ermittlung der Gesamtlängeder Frage
+            Lueckenposition_Beginn = Text.IndexOf("_") 'ermitteln des Lückenbeginns
+            Ausschnittende = Len(Text) 'Ermittlung der Gesamtlängeder Frage
 
             ' A gap at the very end of the text runs up to Ausschnittende.
             Lueckenposition_anfang = Ausschnittende
             Lueckenlaenge = Ausschnittende - Lueckenposition_Beginn
             For Zeichenanzahl = Lueckenposition_Beginn To Ausschnittende - 1
                 'Lückenende suchen weil unabhängig von Lückenlängebei falsch selbstdefinierten Texten (in Texteditor!)
-                Zeichen = CChar(Text.Substring(Zeichenanzahl, 1))
+                Zeichen = Text.Substring(Zeichenanzahl, 1)
                 If Zeichen <> "_" Then
                     Lueckenposition_anfang = Zeichenanzahl
                     Lueckenlaenge = Zeichenanzahl - Lueckenposition_Beginn
@@ -392,19 +392,19 @@ Zusatzbild_ausdrucken_beendet_LT:
 
             'Lückentexte ergänzen
             Lueckenwort = Frage_Antwort_LT(Fragenummern(Fragenzaehler, 2), IR)
-            Lueckenanfangs_index = CShort(Text_Lueckenfuellen.IndexOf("_")) 'ermitteln des ersten Indexzeichens an der Stelle , wo die Lücke beginnt
+            Lueckenanfangs_index = Text_Lueckenfuellen.IndexOf("_") 'ermitteln des ersten Indexzeichens an der Stelle , wo die Lücke beginnt
 
             'Da die Lücke bei der ersten Frage groß beginnt weil, wird Lückenanfangsindex um 1 zurückgesetzt
             If Anfangsbuchstabe(Fragenummern(Fragenzaehler, 2), IR) = "1" Then Lueckenanfangs_index = Lueckenanfangs_index - 1
 
-            Ausschnittende = CShort(Len(Text_Lueckenfuellen)) 'Gesamtlänge des Textausschnittes, der zu bearbeiten ist ermitteln
+            Ausschnittende = Len(Text_Lueckenfuellen) 'Gesamtlänge des Textausschnittes, der zu bearbeiten ist ermitteln
 
             'zur Ermittlung der Längung der Lücke
             ' A gap at the very end of the text runs up to Ausschnittende.
             Lueckenlaenge = Ausschnittende - Lueckenanfangs_index
             For Zeichenanzahl = (Lueckenanfangs_index + 1) To Ausschnittende - 1
                 'Lückenende suchen weil unabhängig von Lückenlänge bei falsch selbstdefinierten Texten (in Texteditor!)
-                zeichen = CChar(Text_Lueckenfuellen.Substring(Zeichenanzahl, 1))
+                zeichen = Text_Lueckenfuellen.Substring(Zeichenanzahl, 1)
 
                 If zeichen <> "_" Then 'solange Text
                     Lueckenlaenge = Zeichenanzahl - Lueckenanfangs_index
@@ -439,7 +439,7 @@ Zusatzbild_ausdrucken_beendet_LT:
         '-----------------------------------------------------------------------------------------------------------------------------------------------------------------
 
         Do While restwort.Contains(Zeichen)
-            Zeilenende = CShort(Len(Textzeile) - 1)
+            Zeilenende = Len(Textzeile) - 1
             For Index = 0 To Zeilenende
 
                 'wenn Textzeile das Zeichen hat
@@ -460,7 +460,7 @@ Zusatzbild_ausdrucken_beendet_LT:
 
                 End If
 
-                Textende = CShort(Len(restwort) - 1)
+                Textende = Len(restwort) - 1
                 ' The For bound still uses the original length, so this exit stops at the last
                 ' character of the shortened text.
                 If Index >= Textende Then
@@ -537,7 +537,7 @@ Zusatzbild_ausdrucken_beendet_LT:
 
 
                 'Text übergeben in Abhängigkeit des vorher durchgeführten Zeilenumbruches
-                Leerzeichenposition = CShort(X.IndexOf(ChrW(13)))
+                Leerzeichenposition = X.IndexOf(ChrW(13))
 
                 'wenn ein "\r" in der Zeile auftaucht, dann nur die davorliegenden Zeichen übergeben, den Rest vor den übrigen Text hängen
 
@@ -553,21 +553,21 @@ Zusatzbild_ausdrucken_beendet_LT:
                 'Restlänge für die Schleifenbedingung merken
                 Textlänge = X.Length
                 'Weiterführen des Druckstringindexes
-                Index = CShort(Index + 1)
+                Index = Index + 1
             Loop
 
             ' Text that was already no longer than Laenge is split only here, at each remaining
             ' CR.
             While True
                 'es sind noch nicht alle "\r" verarbeitet worden, daher immer wieder neu überprüfen
-                Leerzeichenposition = CShort(X.IndexOf(ChrW(13)))
+                Leerzeichenposition = X.IndexOf(ChrW(13))
                 If X.IndexOf(ChrW(13)) > -1 Then 'für den Text, der sowiso sofort unter der länge ist
                     ' es wird immer nur der davorliegende String an die Druckvorlage übergeben, der Rest nur weiterverarbeitet
                     Druck(Index) = X.Substring(0, Leerzeichenposition)
                     X = X.Substring(Leerzeichenposition + 1)
                     Textlänge = X.Length
                     'Weiterführung des DruckIndexes
-                    Index = CShort(Index + 1)
+                    Index = Index + 1
                 Else
                     Exit While
                 End If

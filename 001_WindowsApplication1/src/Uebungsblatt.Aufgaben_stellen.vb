@@ -303,7 +303,7 @@ Partial Public Class Uebungsblatt
         Text_L = Zeichen_entfernen(Text_L, "!")
         Dim z_aktuell As Char
         For z As Short = 0 To Len(Text_L) - 1
-            z_aktuell = CChar(Text_L.Substring(z, 1))
+            z_aktuell = Text_L.Substring(z, 1)
             Select Case z_aktuell
                 Case "a"c To "z"c
                     ' Subtracting 32 maps only ASCII a-z to A-Z. Letters other than ä, ü, ö and ß
@@ -337,7 +337,7 @@ Partial Public Class Uebungsblatt
             richtig = True
         Else
             For z As Short = 0 To z_Text_1 - 1
-                Dim z_aktuell As Char = CChar(Text_1.Substring(z, 1))
+                Dim z_aktuell As Char = Text_1.Substring(z, 1)
                 If Text_2.Contains(z_aktuell) Then z_Treffer += 1
             Next
             ' Example: with 10 characters and 9 found, 0.9 is accepted; with 8 found, 0.8 is not,

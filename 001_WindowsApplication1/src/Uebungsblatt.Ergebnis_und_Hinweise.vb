@@ -518,8 +518,8 @@ Partial Public Class Uebungsblatt
     Public Sub richtig()
         ' Sound_und_Laenge keeps the file in column 0 and its duration in column 1, selected by Nr
         ' + 1.
-        Pfadname = Sound_und_Laenge(CStr(Nr + 1), 0)
-        Soundzeit = Sound_und_Laenge(CStr(Nr + 1), 1)
+        Pfadname = Sound_und_Laenge(Nr + 1, 0)
+        Soundzeit = Sound_und_Laenge(Nr + 1, 1)
         pb_Hinweis.BackgroundImage = Bild_laden(Pfad + "\Bilder\Richtig.jpg")
         Sprechen()
     End Sub
