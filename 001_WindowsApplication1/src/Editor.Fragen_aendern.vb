@@ -461,7 +461,7 @@ Partial Public Class Editor
         ' The slot for the new question is left empty here.
         Fragenummern(Fragenzaehler, 1) = ""
         Fragenummern(Fragenzaehler, 2) = ""
-        Dim Ar As Short = Ende_feststellen("LT")
+        Dim Ende_LT As Short = Ende_feststellen("LT")
         If Fragenzaehler > 1 Then
             ' The new LT index is one past the nearest LT at or before the cursor. The cursor slot
             ' was just blanked, so the search really starts one position earlier. Example: order
@@ -479,7 +479,7 @@ Partial Public Class Editor
 
         ' LT entries from the last one down to L shift one place up, highest first, so that no
         ' entry is overwritten before it has been copied.
-        For r As Short = Ar To L Step -1
+        For r As Short = Ende_LT To L Step -1
             Frage_Antwort_LT(r + 1, 0) = Frage_Antwort_LT(r, 0)
             Frage_Antwort_LT(r + 1, 1) = Frage_Antwort_LT(r, 1)
             Frage_Antwort_LT(r + 1, 2) = Frage_Antwort_LT(r, 2)
@@ -550,7 +550,7 @@ Partial Public Class Editor
         Next
         Fragenummern(Fragenzaehler, 1) = ""
         Fragenummern(Fragenzaehler, 2) = ""
-        Dim Ar As Short = Ende_feststellen("MC")
+        Dim Ende_MC As Short = Ende_feststellen("MC")
 
         If Fragenzaehler > 1 Then
             ' The new MC index is one past the nearest MC at or before the cursor. If there is
@@ -565,7 +565,7 @@ Partial Public Class Editor
             L = 1
         End If
 
-        For r As Short = Ar To L Step -1
+        For r As Short = Ende_MC To L Step -1
             Frage_Antwort_MC(r + 1, 0) = Frage_Antwort_MC(r, 0)
             Frage_Antwort_MC(r + 1, 1) = Frage_Antwort_MC(r, 1)
             Frage_Antwort_MC(r + 1, 2) = Frage_Antwort_MC(r, 2)

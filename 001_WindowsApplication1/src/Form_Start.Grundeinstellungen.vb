@@ -83,7 +83,7 @@ Partial Public Class Form_Start
         Dim DirInfo_H1 As DirectoryInfo
         Dim DirInfo_H As DirectoryInfo
         Dim H_DirInfo_H As DirectoryInfo
-        Dim ZielDirInfo_H As DirectoryInfo
+        Dim Bilder_DirInfo_H As DirectoryInfo
 
         DirInfo_H1 = New DirectoryInfo(Pfad + "\Fragenkataloge")
         Dim Verzn As DirectoryInfo
@@ -109,9 +109,9 @@ Partial Public Class Form_Start
                 Next Datei
                 ' Every catalogue subfolder in the source needs a Bilder folder. GetFiles on a
                 ' missing folder throws DirectoryNotFoundException.
-                ZielDirInfo_H = New DirectoryInfo(Pfad + "\Fragenkataloge\" + Verzn.Name + "\" + Unterverz.Name + "\Bilder")
+                Bilder_DirInfo_H = New DirectoryInfo(Pfad + "\Fragenkataloge\" + Verzn.Name + "\" + Unterverz.Name + "\Bilder")
                 Dim Bild As FileInfo
-                For Each Bild In ZielDirInfo_H.GetFiles
+                For Each Bild In Bilder_DirInfo_H.GetFiles
                     If Not File.Exists(SP + "\Spiel des Wissens\Fragenkataloge\" + Verzn.Name + "\" + Unterverz.Name + "\Bilder\" + Bild.Name) Then
                         File.Copy(Pfad + "\Fragenkataloge\" + Verzn.Name + "\" + Unterverz.Name + "\Bilder\" + Bild.Name, SP + "\Spiel des Wissens\Fragenkataloge\" + Verzn.Name + "\" + Unterverz.Name + "\Bilder\" + Bild.Name)
                     End If

@@ -486,13 +486,13 @@ Partial Public Class Form_Start
     End Sub
 
     Sub Passwort_laden()
-        Dim MyString As String = File.ReadAllText(SP & _
+        Dim Passwortdatei As String = File.ReadAllText(SP & _
                                                   "\Spiel des " & _
                                                   "Wissens" & _
                                                   "\Editor" & _
                                                   ".txt")
         ' Only the first four characters are kept; a shorter file makes Substring throw.
-        Passworttext = MyString.Substring(0, 4)
+        Passworttext = Passwortdatei.Substring(0, 4)
     End Sub
 
     ''' <summary>
